@@ -1,0 +1,53 @@
+Partial Class frmEinkaufszettel
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TabLebensmittel As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents btnNewRow As System.Windows.Forms.Button
+    Friend WithEvents lblSumme As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents chkAlphabet As System.Windows.Forms.CheckBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents lblMarkt As System.Windows.Forms.Label
+    Friend WithEvents cboMarkt As System.Windows.Forms.ComboBox
+    Friend WithEvents btnArtikelEingeben As System.Windows.Forms.Button
+    Friend WithEvents btnAlle As System.Windows.Forms.Button
+    Friend WithEvents btnPrintAll As System.Windows.Forms.Button
+    Friend WithEvents btnOnlyAuswahl As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtFind As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cmdFind As System.Windows.Forms.Button
+    Friend WithEvents btnFavoriten As System.Windows.Forms.Button
+    Friend WithEvents btnPrintFavoriten As System.Windows.Forms.Button
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tlbWochenmarkt As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlbMetzger As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlbBaecker As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblFavoriten As System.Windows.Forms.Label
+    Friend WithEvents lblAuswahl As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblSumAll As System.Windows.Forms.Label
+    Friend WithEvents lblSumAusw As System.Windows.Forms.Label
+    Friend WithEvents lblSumFav As System.Windows.Forms.Label
+    Friend WithEvents tlbResetAusw As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlbResetFav As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlbSaveFav As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlbDelArtikel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents sep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents chkEinkaufsort As System.Windows.Forms.CheckBox
+    Friend WithEvents tlbNewLine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents OptionenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGelb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBlau As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOhneFarbe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabelleArtikelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImportCSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuResetAusw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuResetFav As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sepImport As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmKochrezepte
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuAnzStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTabellen As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuListShowAlle As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents sepAlleAnz As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuTabFontSize As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu8 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu9 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu10 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu12 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSepSave As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFontListe As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHilfe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHilfeHtml As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHilfeListe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHilfeFoto As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents SepInfo As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuInfo As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tlbListeDrucken As System.Windows.Forms.ToolStripButton
+    Friend WithEvents sep3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents tlbEinkZettDrucken As System.Windows.Forms.ToolStripButton
+    Public WithEvents tlbTabelle As System.Windows.Forms.ToolStripButton
+    Public WithEvents btnDelFoto As System.Windows.Forms.ToolStripButton
+    Public WithEvents tlbFoto As System.Windows.Forms.ToolStripButton
+    Public WithEvents Toolbar1 As System.Windows.Forms.ToolStrip
+    Public WithEvents _Toolbar1_Button1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents tlbNew As System.Windows.Forms.ToolStripButton
+    Public WithEvents tlbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents sep5 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents tlbDuplizieren As System.Windows.Forms.ToolStripButton
+    Friend WithEvents sep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents sep4 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents tbaBrief As System.Windows.Forms.ToolStripButton
+    Public WithEvents sep9 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents tbaEmail As System.Windows.Forms.ToolStripButton
+    Public WithEvents sep10 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents tlbEnde As System.Windows.Forms.ToolStripButton
+    Friend WithEvents List1 As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents grdPrint As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents cboKategorie As System.Windows.Forms.ComboBox
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents txtBezeichnung As System.Windows.Forms.TextBox
+    Friend WithEvents txtKohlehydrate As System.Windows.Forms.TextBox
+    Friend WithEvents txtFrei6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblFrei6 As System.Windows.Forms.TextBox
+End Class
