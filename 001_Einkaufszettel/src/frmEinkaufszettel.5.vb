@@ -349,7 +349,8 @@ Partial Public Class frmEinkaufszettel
         btnAlle_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tlbEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbEnd.Click
+    Private Sub tlbEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbEnd.Click, BeendenToolStripMenuItem.Click
+
         Me.Close()
     End Sub
 

@@ -1,0 +1,171 @@
+' Stand-in for C1.Win.C1FlexGrid (see C1FlexGrid.vb): printing. PrintGrid prints the shown rows
+' and columns on as many pages as they need, with header and footer on each page.
+Imports System.Drawing.Printing
+
+''' <summary>The print settings of a grid: document, header and footer fonts and preview dialog.</summary>
+Public Class GridPrinter
+    Public ReadOnly Property PrintDocument As New PrintDocument()
+    Public Property HeaderFont As Font = New Font("Arial", 10)
+    Public Property FooterFont As Font = New Font("Arial", 8)
+    Public ReadOnly Property PrintPreviewDialog As New PrintPreviewDialog()
+End Class
+
+Partial Public Class C1FlexGrid
+
+    Public ReadOnly Property PrintParameters As New GridPrinter()
+
+    Private _printHeader, _printFooter As String
+    Private _printFit As Boolean
+    Private _printRows, _printCols As List(Of Integer)
+    Private _pageStarts As List(Of Integer)
+    Private _page As Integer
+
+    Private Sub InitPrinting()
+        AddHandler PrintParameters.PrintDocument.BeginPrint, AddressOf PrintBegin
+        AddHandler PrintParameters.PrintDocument.PrintPage, AddressOf PrintPage
+    End Sub
+
+    ''' <summary>
+    ''' Prints the grid with the dialogs the flags ask for. Header and footer hold left, centre and
+    ''' right parts separated by tabs; {0} is the page number and {1} the page count.
+    ''' </summary>
+    Public Sub PrintGrid(docName As String, flags As PrintGridFlags, header As String, footer As String)
+        FinishEditing(False)
+        Dim doc As PrintDocument = PrintParameters.PrintDocument
+        doc.DocumentName = docName
+        _printHeader = header
+        _printFooter = footer
+        _printFit = (flags And PrintGridFlags.FitToPageWidth) <> 0
+        If (flags And PrintGridFlags.ShowPageSetupDialog) <> 0 Then
+            Using dlg As New PageSetupDialog With {.Document = doc}
+                If dlg.ShowDialog() <> DialogResult.OK Then Return
+            End Using
+        End If
+        If (flags And PrintGridFlags.ShowPrintDialog) <> 0 Then
+            Using dlg As New PrintDialog With {.Document = doc}
+                If dlg.ShowDialog() <> DialogResult.OK Then Return
+            End Using
+        End If
+        If (flags And PrintGridFlags.ShowPreviewDialog) <> 0 Then
+            PrintParameters.PrintPreviewDialog.Document = doc
+            PrintParameters.PrintPreviewDialog.ShowDialog()
+        Else
+            doc.Print()
+        End If
+    End Sub
+
+    ''' <summary>Hundredths of an inch per screen pixel, times the fit-to-width factor.</summary>
+    Private Function PrintScale(bounds As Rectangle) As Single
+        Dim width As Integer = 0
+        For Each c As Integer In _printCols
+            width += Cols(c).WidthDisplay
+        Next
+        Dim s As Single = 100.0F / 96.0F
+        If _printFit AndAlso width * s > bounds.Width Then s = CSng(bounds.Width / width)
+        Return s
+    End Function
+
+    Private Function BodyBounds(bounds As Rectangle) As Rectangle
+        Dim top As Integer = PrintParameters.HeaderFont.Height * 2
+        Dim bottom As Integer = PrintParameters.FooterFont.Height * 2
+        Return New Rectangle(bounds.X, bounds.Y + top, bounds.Width, bounds.Height - top - bottom)
+    End Function
+
+    ''' <summary>Splits the shown rows into pages before the first page is printed.</summary>
+    Private Sub PrintBegin(sender As Object, e As PrintEventArgs)
+        _printRows = New List(Of Integer)
+        _printCols = New List(Of Integer)
+        For r As Integer = Rows.Fixed To Rows.Count - 1
+            If Rows(r).Visible Then _printRows.Add(r)
+        Next
+        For c As Integer = 0 To Cols.Count - 1
+            If Cols(c).Visible Then _printCols.Add(c)
+        Next
+        Dim ps As PageSettings = PrintParameters.PrintDocument.DefaultPageSettings
+        Dim bounds As Rectangle = BodyBounds(New Rectangle(ps.Bounds.X + ps.Margins.Left, ps.Bounds.Y + ps.Margins.Top,
+            ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom))
+
+        Dim scale As Single = PrintScale(bounds)
+        Dim room As Single = bounds.Height - FixedHeight() * scale
+        _pageStarts = New List(Of Integer) From {0}
+        Dim used As Single = 0
+        For i As Integer = 0 To _printRows.Count - 1
+            Dim h As Single = Rows(_printRows(i)).HeightDisplay * scale
+            If used + h > room AndAlso used > 0 Then
+                _pageStarts.Add(i)
+                used = 0
+            End If
+            used += h
+        Next
+        _page = 0
+    End Sub
+
+    Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
+        Dim body As Rectangle = BodyBounds(e.MarginBounds)
+        Dim scale As Single = PrintScale(body)
+        Dim g As Graphics = e.Graphics
+        Dim count As Integer = _pageStarts.Count
+        PrintHeaderFooter(g, _printHeader, PrintParameters.HeaderFont, New RectangleF(e.MarginBounds.X, e.MarginBounds.Y, e.MarginBounds.Width, PrintParameters.HeaderFont.Height * 2), count)
+        PrintHeaderFooter(g, _printFooter, PrintParameters.FooterFont, New RectangleF(e.MarginBounds.X, body.Bottom, e.MarginBounds.Width, PrintParameters.FooterFont.Height * 2), count)
+        Dim lines As New List(Of Integer)
+        For r As Integer = 0 To Rows.Fixed - 1
+            If Rows(r).Visible Then lines.Add(r)
+        Next
+        Dim last As Integer = If(_page + 1 < count, _pageStarts(_page + 1), _printRows.Count)
+        For i As Integer = _pageStarts(_page) To last - 1
+            lines.Add(_printRows(i))
+        Next
+        Using font As New Font(Me.Font.FontFamily, Me.Font.Size * scale * 96.0F / 100.0F, Me.Font.Style),
+              fixedFont As New Font(If(Styles.Fixed.Font, Me.Font).FontFamily, If(Styles.Fixed.Font, Me.Font).Size * scale * 96.0F / 100.0F, If(Styles.Fixed.Font, Me.Font).Style)
+            Dim y As Single = body.Y
+            For Each r As Integer In lines
+                Dim h As Single = Rows(r).HeightDisplay * scale
+                Dim x As Single = body.X
+                For Each c As Integer In _printCols
+                    Dim w As Single = Cols(c).WidthDisplay * scale
+                    PrintCell(g, r, c, New RectangleF(x, y, w, h), If(r < Rows.Fixed OrElse c < Cols.Fixed, fixedFont, font))
+                    x += w
+                Next
+                y += h
+            Next
+        End Using
+        _page += 1
+        e.HasMorePages = _page < count
+    End Sub
+
+    Private Sub PrintCell(g As Graphics, r As Integer, c As Integer, rect As RectangleF, font As Font)
+        Dim fixedCell As Boolean = r < Rows.Fixed OrElse c < Cols.Fixed
+        Dim back As Color = If(fixedCell, Styles.Fixed.BackColor, Styles.Normal.BackColor)
+        If Not fixedCell AndAlso Cols(c).StyleDisplay.BackColor <> Color.Empty Then back = Cols(c).StyleDisplay.BackColor
+        Using b As New SolidBrush(back)
+            g.FillRectangle(b, rect)
+        End Using
+        g.DrawRectangle(Pens.Gray, rect.X, rect.Y, rect.Width, rect.Height)
+        Dim img As Image = Nothing
+        If Rows(r).Images.TryGetValue(c, img) AndAlso img IsNot Nothing Then
+            g.DrawImage(img, FitInto(img.Size, Rectangle.Round(RectangleF.Inflate(rect, -2, -2))))
+        End If
+        Dim text As String = DisplayText(r, c)
+        If Not fixedCell AndAlso Cols(c).DataType Is GetType(Boolean) Then text = If(CBool(If(GetData(r, c), False)), "X", "")
+        Dim flags As TextFormatFlags = TextFlags(r, c, Cols(c).StyleDisplay.WordWrap OrElse Styles.Normal.WordWrap)
+        Using fmt As New StringFormat()
+            fmt.LineAlignment = StringAlignment.Center
+            fmt.Alignment = If((flags And TextFormatFlags.Right) <> 0, StringAlignment.Far, If((flags And TextFormatFlags.HorizontalCenter) <> 0, StringAlignment.Center, StringAlignment.Near))
+            If (flags And TextFormatFlags.WordBreak) = 0 Then fmt.FormatFlags = StringFormatFlags.NoWrap
+            fmt.Trimming = StringTrimming.EllipsisCharacter
+            g.DrawString(text, font, Brushes.Black, RectangleF.Inflate(rect, -2, 0), fmt)
+        End Using
+    End Sub
+
+    Private Sub PrintHeaderFooter(g As Graphics, text As String, font As Font, rect As RectangleF, count As Integer)
+        If String.IsNullOrEmpty(text) Then Return
+        Dim parts() As String = text.Replace("{0}", CStr(_page + 1)).Replace("{1}", CStr(count)).Split(ControlChars.Tab)
+        Dim aligns() As StringAlignment = {StringAlignment.Near, StringAlignment.Center, StringAlignment.Far}
+        For i As Integer = 0 To Math.Min(parts.Length, 3) - 1
+            Using fmt As New StringFormat With {.Alignment = aligns(i), .LineAlignment = StringAlignment.Center}
+                g.DrawString(parts(i), font, Brushes.Black, rect, fmt)
+            End Using
+        Next
+    End Sub
+
+End Class

@@ -1,0 +1,151 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test bodies on one UI thread and answers the dialogs that the programs open, the way a
+''' user would: each expected dialog gets the next answer in the queue, an unexpected one is
+''' recorded and cancelled.
+''' </summary>
+Public Module Ui
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Answers As New Queue(Of Func(Of Form, Boolean))
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Private WithEvents Watch As System.Windows.Forms.Timer
+    ''' <summary>The texts of the message boxes shown since the test began.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Dialogs that opened with no answer queued.</summary>
+    Public ReadOnly Unexpected As New List(Of String)
+
+    Sub New()
+        Dim t As New Thread(AddressOf Loop_) With {.IsBackground = True}
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+    End Sub
+
+    Private Sub Loop_()
+        Watch = New System.Windows.Forms.Timer With {.Interval = 100}
+        Watch.Start()
+        For Each a As Action In Work.GetConsumingEnumerable()
+            a()
+        Next
+    End Sub
+
+    ''' <summary>Runs the body on the UI thread with empty answer and message lists.</summary>
+    Public Sub Run(body As Action)
+        Dim err As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Answers.Clear()
+                         Messages.Clear()
+                         Unexpected.Clear()
+                         Try
+                             body()
+                             Assert.Empty(Unexpected)
+                         Catch ex As Exception
+                             err = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ''' <summary>Lets the form process its messages for the given time.</summary>
+    Public Sub Pump(Optional ms As Integer = 200)
+        Dim until As Date = Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Now < until
+    End Sub
+
+    ''' <summary>Queues the answer for the next dialog: it returns True once it has closed the form.</summary>
+    Public Sub Expect(answer As Func(Of Form, Boolean))
+        Answers.Enqueue(answer)
+    End Sub
+
+    ''' <summary>The next message box is answered with the button.</summary>
+    Public Sub Reply(result As DialogResult)
+        Expect(Function(f)
+                   f.DialogResult = result
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>The next dialog of the given type is handled by the action, then closed with OK.</summary>
+    Public Sub ExpectForm(Of T As Form)(act As Action(Of T), Optional result As DialogResult = DialogResult.OK)
+        Expect(Function(f)
+                   If Not TypeOf f Is T Then Return False
+                   act(DirectCast(f, T))
+                   If f.Visible Then f.DialogResult = result
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>The common dialog (folder, colour, font, print ...) that a dialog form stands for.</summary>
+    Public Function Owner(f As Form) As CommonDialog
+        Dim fi As FieldInfo = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(fi Is Nothing, Nothing, TryCast(fi.GetValue(f), CommonDialog))
+    End Function
+
+    ''' <summary>The next folder dialog returns the path.</summary>
+    Public Sub PickFolder(path As String)
+        Expect(Function(f)
+                   Dim d As FolderBrowserDialog = TryCast(Owner(f), FolderBrowserDialog)
+                   If d Is Nothing Then Return False
+                   d.SelectedPath = path
+                   f.DialogResult = DialogResult.OK
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>The next open or save dialog gets the file name typed and its button clicked.</summary>
+    Public Sub PickFile(path As String)
+        Expect(Function(f)
+                   Dim d As FileDialog = TryCast(Owner(f), FileDialog)
+                   If d Is Nothing Then Return False
+                   Dim field As Func(Of String, Control) = Function(n) DirectCast(GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d), Control)
+                   field("fileNameComboBox").Text = path
+                   DirectCast(field("openSaveButton"), Button).PerformClick()
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>The next common dialog is set up by the action and closed with OK.</summary>
+    Public Sub Confirm(Of T As CommonDialog)(Optional act As Action(Of T) = Nothing)
+        Expect(Function(f)
+                   Dim d As T = TryCast(Owner(f), T)
+                   If d Is Nothing Then Return False
+                   If act IsNot Nothing Then act(d)
+                   f.DialogResult = DialogResult.OK
+                   Return True
+               End Function)
+    End Sub
+
+    Private Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Modal OrElse Not f.Visible OrElse Handled.Contains(f) Then Continue For
+            Handled.Add(f)
+            Dim text As String = TextOf(f)
+            If text IsNot Nothing Then Messages.Add(text)
+            If Answers.Count = 0 OrElse Not Answers.Dequeue()(f) Then
+
+                Unexpected.Add(f.GetType().Name & ": " & If(text, f.Text))
+                f.DialogResult = DialogResult.Cancel
+            End If
+        Next
+        Handled.RemoveWhere(Function(f) Not f.Visible)
+    End Sub
+
+    ''' <summary>The text of a message box, Nothing for other forms.</summary>
+    Private Function TextOf(f As Form) As String
+        Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(fi Is Nothing, Nothing, CStr(fi.GetValue(f)))
+    End Function
+
+End Module
