@@ -64,7 +64,54 @@ Public Module Ui
         Loop While Now < until
     End Sub
 
+    ''' <summary>A real mouse click (xdotool) at the point of the control, its centre by default.</summary>
+    Public Sub Click(c As Control, Optional pt As Point? = Nothing, Optional toPt As Point? = Nothing)
+        Dim p As Point = c.PointToScreen(If(pt, New Point(c.Width \ 2, c.Height \ 2)))
+        If toPt.HasValue Then
+            Dim q As Point = c.PointToScreen(toPt.Value)
+            Xdotool("mousemove --sync " & p.X & " " & p.Y & " mousedown 1 sleep 0.3 mousemove --sync " & q.X & " " & q.Y & " sleep 0.3 mouseup 1")
+        Else
+            Xdotool("mousemove --sync " & p.X & " " & p.Y & " click 1")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Types real keys (xdotool) into the focused control: text, with keys in braces such as
+    ''' {Return}, {Tab}, {F3} or {Down}.
+    ''' </summary>
+    Public Sub Keys(text As String)
+        For Each part As String In System.Text.RegularExpressions.Regex.Split(text, "(\{[^}]+\})")
+            If part = "" Then Continue For
+            If part.StartsWith("{") Then
+                Xdotool("key " & part.Trim("{"c, "}"c))
+            Else
+                Xdotool("type --delay 30 -- '" & part & "'")
+            End If
+        Next
+    End Sub
+
+    Private Sub Xdotool(args As String)
+        Pump(100)
+        Using x As Process = Process.Start(New ProcessStartInfo("sh", "-c ""xdotool " & args & """") With {.UseShellExecute = False})
+            Do Until x.HasExited
+                Pump(20)
+            Loop
+        End Using
+        Pump(300)
+    End Sub
+
+
+    ''' <summary>Chooses an item of a combo box with the mouse: its arrow, then the item in the list.</summary>
+    Public Sub Choose(combo As ComboBox, item As String)
+        Dim i As Integer = combo.Items.IndexOf(item)
+        Assert.True(i >= 0 AndAlso i < combo.MaxDropDownItems, item & " not in the first items of the list")
+        Click(combo, New Point(combo.Width - 8, combo.Height \ 2))
+        Click(combo, New Point(20, combo.Height + combo.ItemHeight * i + combo.ItemHeight \ 2))
+    End Sub
+
+
     ''' <summary>Queues the answer for the next dialog: it returns True once it has closed the form.</summary>
+
     Public Sub Expect(answer As Func(Of Form, Boolean))
         Answers.Enqueue(answer)
     End Sub
@@ -77,15 +124,26 @@ Public Module Ui
                End Function)
     End Sub
 
-    ''' <summary>The next dialog of the given type is handled by the action, then closed with OK.</summary>
+    ''' <summary>
+    ''' The next dialog of the given type is handled by the action (once the dialog runs, so that it
+    ''' may open dialogs of its own), then closed with the result unless it closed itself.
+    ''' </summary>
     Public Sub ExpectForm(Of T As Form)(act As Action(Of T), Optional result As DialogResult = DialogResult.OK)
         Expect(Function(f)
                    If Not TypeOf f Is T Then Return False
-                   act(DirectCast(f, T))
-                   If f.Visible Then f.DialogResult = result
+                   f.BeginInvoke(New MethodInvoker(Sub()
+                                                       Try
+                                                           act(DirectCast(f, T))
+                                                       Catch ex As Exception
+                                                           Unexpected.Add(f.GetType().Name & ": " & ex.ToString())
+                                                       End Try
+                                                       If f.Visible Then f.DialogResult = result
+                                                   End Sub))
+
                    Return True
                End Function)
     End Sub
+
 
     ''' <summary>The common dialog (folder, colour, font, print ...) that a dialog form stands for.</summary>
     Public Function Owner(f As Form) As CommonDialog
@@ -131,6 +189,8 @@ Public Module Ui
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse Not f.Visible OrElse Handled.Contains(f) Then Continue For
             Handled.Add(f)
+            ' A dialog form shown again (a default instance) is a new dialog.
+            AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Handled.Remove(f)
             Dim text As String = TextOf(f)
             If text IsNot Nothing Then Messages.Add(text)
             If Answers.Count = 0 OrElse Not Answers.Dequeue()(f) Then
@@ -139,10 +199,48 @@ Public Module Ui
                 f.DialogResult = DialogResult.Cancel
             End If
         Next
-        Handled.RemoveWhere(Function(f) Not f.Visible)
+    End Sub
+
+
+    ''' <summary>
+    ''' Runs the action and returns the text of the PDF that the printer stand-in (cups-pdf) writes
+    ''' for it into ~/PDF of the user as the system knows him; Nothing when none comes in 30 s.
+    ''' </summary>
+    Public Function Printed(action As Action) As String
+        Dim dir As String = Path.Combine(Shell("getent passwd $(id -u) | cut -d: -f6").Trim(), "PDF")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        action()
+        Dim until As Date = Now.AddSeconds(30)
+        Do While Now < until
+            Pump(300)
+            If Directory.Exists(dir) AndAlso Shell("lpstat -o").Trim() = "" Then
+                Dim pdf As String = Directory.GetFiles(dir, "*.pdf").FirstOrDefault()
+                If pdf IsNot Nothing Then Return Shell("pdftotext -layout '" & pdf & "' -")
+            End If
+        Loop
+        Return Nothing
+    End Function
+
+
+    ''' <summary>The output of a shell command.</summary>
+    Public Function Shell(command As String) As String
+        Dim psi As New ProcessStartInfo("sh", "-c """ & command.Replace("""", "\""") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(psi)
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output
+        End Using
+    End Function
+
+    ''' <summary>Clicks the print button of a print preview.</summary>
+    Public Sub PrintFromPreview(d As PrintPreviewDialog)
+        Dim bar As ToolBar = d.Controls.OfType(Of ToolBar)().First()
+        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
     End Sub
 
     ''' <summary>The text of a message box, Nothing for other forms.</summary>
+
+
     Private Function TextOf(f As Form) As String
         Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         Return If(fi Is Nothing, Nothing, CStr(fi.GetValue(f)))

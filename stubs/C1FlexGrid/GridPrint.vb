@@ -8,7 +8,19 @@ Public Class GridPrinter
     Public Property HeaderFont As Font = New Font("Arial", 10)
     Public Property FooterFont As Font = New Font("Arial", 8)
     Public ReadOnly Property PrintPreviewDialog As New PrintPreviewDialog()
+
+    Public Sub New()
+        ' The print button of Mono's preview prints nothing; under Mono the document is printed here.
+        Dim bar As ToolBar = PrintPreviewDialog.Controls.OfType(Of ToolBar)().FirstOrDefault()
+        If bar Is Nothing OrElse Type.GetType("Mono.Runtime") Is Nothing Then Return
+        AddHandler bar.ButtonClick, Sub(sender As Object, e As ToolBarButtonClickEventArgs)
+                                        If bar.Buttons.IndexOf(e.Button) <> 0 Then Return
+                                        PrintDocument.PrintController = New StandardPrintController()
+                                        PrintDocument.Print()
+                                    End Sub
+    End Sub
 End Class
+
 
 Partial Public Class C1FlexGrid
 
@@ -18,6 +30,7 @@ Partial Public Class C1FlexGrid
     Private _printFit As Boolean
     Private _printRows, _printCols As List(Of Integer)
     Private _pageStarts As List(Of Integer)
+    Private _colGroups As List(Of List(Of Integer))
     Private _page As Integer
 
     Private Sub InitPrinting()
@@ -71,7 +84,10 @@ Partial Public Class C1FlexGrid
         Return New Rectangle(bounds.X, bounds.Y + top, bounds.Width, bounds.Height - top - bottom)
     End Function
 
-    ''' <summary>Splits the shown rows into pages before the first page is printed.</summary>
+    ''' <summary>
+    ''' Splits the shown rows into pages, and the columns into groups of a page width (each with
+    ''' the fixed columns), before the first page is printed.
+    ''' </summary>
     Private Sub PrintBegin(sender As Object, e As PrintEventArgs)
         _printRows = New List(Of Integer)
         _printCols = New List(Of Integer)
@@ -97,6 +113,20 @@ Partial Public Class C1FlexGrid
             End If
             used += h
         Next
+        _colGroups = New List(Of List(Of Integer))
+        Dim fixedCols As List(Of Integer) = _printCols.FindAll(Function(c) c < Cols.Fixed)
+        Dim group As New List(Of Integer)(fixedCols)
+        Dim width As Single = fixedCols.Sum(Function(c) Cols(c).WidthDisplay * scale)
+        For Each c As Integer In _printCols.FindAll(Function(k) k >= Cols.Fixed)
+            If width + Cols(c).WidthDisplay * scale > bounds.Width AndAlso group.Count > fixedCols.Count Then
+                _colGroups.Add(group)
+                group = New List(Of Integer)(fixedCols)
+                width = fixedCols.Sum(Function(k) Cols(k).WidthDisplay * scale)
+            End If
+            group.Add(c)
+            width += Cols(c).WidthDisplay * scale
+        Next
+        _colGroups.Add(group)
         _page = 0
     End Sub
 
@@ -104,15 +134,16 @@ Partial Public Class C1FlexGrid
         Dim body As Rectangle = BodyBounds(e.MarginBounds)
         Dim scale As Single = PrintScale(body)
         Dim g As Graphics = e.Graphics
-        Dim count As Integer = _pageStarts.Count
+        Dim count As Integer = _pageStarts.Count * _colGroups.Count
+        Dim chunk As Integer = _page \ _colGroups.Count
         PrintHeaderFooter(g, _printHeader, PrintParameters.HeaderFont, New RectangleF(e.MarginBounds.X, e.MarginBounds.Y, e.MarginBounds.Width, PrintParameters.HeaderFont.Height * 2), count)
         PrintHeaderFooter(g, _printFooter, PrintParameters.FooterFont, New RectangleF(e.MarginBounds.X, body.Bottom, e.MarginBounds.Width, PrintParameters.FooterFont.Height * 2), count)
         Dim lines As New List(Of Integer)
         For r As Integer = 0 To Rows.Fixed - 1
             If Rows(r).Visible Then lines.Add(r)
         Next
-        Dim last As Integer = If(_page + 1 < count, _pageStarts(_page + 1), _printRows.Count)
-        For i As Integer = _pageStarts(_page) To last - 1
+        Dim last As Integer = If(chunk + 1 < _pageStarts.Count, _pageStarts(chunk + 1), _printRows.Count)
+        For i As Integer = _pageStarts(chunk) To last - 1
             lines.Add(_printRows(i))
         Next
         Using font As New Font(Me.Font.FontFamily, Me.Font.Size * scale * 96.0F / 100.0F, Me.Font.Style),
@@ -121,8 +152,9 @@ Partial Public Class C1FlexGrid
             For Each r As Integer In lines
                 Dim h As Single = Rows(r).HeightDisplay * scale
                 Dim x As Single = body.X
-                For Each c As Integer In _printCols
+                For Each c As Integer In _colGroups(_page Mod _colGroups.Count)
                     Dim w As Single = Cols(c).WidthDisplay * scale
+
                     PrintCell(g, r, c, New RectangleF(x, y, w, h), If(r < Rows.Fixed OrElse c < Cols.Fixed, fixedFont, font))
                     x += w
                 Next
@@ -147,25 +179,45 @@ Partial Public Class C1FlexGrid
         End If
         Dim text As String = DisplayText(r, c)
         If Not fixedCell AndAlso Cols(c).DataType Is GetType(Boolean) Then text = If(CBool(If(GetData(r, c), False)), "X", "")
-        Dim flags As TextFormatFlags = TextFlags(r, c, Cols(c).StyleDisplay.WordWrap OrElse Styles.Normal.WordWrap)
-        Using fmt As New StringFormat()
-            fmt.LineAlignment = StringAlignment.Center
-            fmt.Alignment = If((flags And TextFormatFlags.Right) <> 0, StringAlignment.Far, If((flags And TextFormatFlags.HorizontalCenter) <> 0, StringAlignment.Center, StringAlignment.Near))
-            If (flags And TextFormatFlags.WordBreak) = 0 Then fmt.FormatFlags = StringFormatFlags.NoWrap
-            fmt.Trimming = StringTrimming.EllipsisCharacter
-            g.DrawString(text, font, Brushes.Black, RectangleF.Inflate(rect, -2, 0), fmt)
-        End Using
+        Dim flags As TextFormatFlags = TextFlags(r, c, False)
+        Dim align As StringAlignment = If((flags And TextFormatFlags.Right) <> 0, StringAlignment.Far, If((flags And TextFormatFlags.HorizontalCenter) <> 0, StringAlignment.Center, StringAlignment.Near))
+        PrintText(g, text, font, RectangleF.Inflate(rect, -2, 0), align)
     End Sub
+
+    ''' <summary>
+    ''' Draws the lines of the text that fit into the rectangle (hundredths of an inch), each cut to
+    ''' its width. Mono's printing leaves out text drawn into a layout rectangle and misplaces text
+    ''' drawn at a point in hundredths of an inch, so the text is drawn at points measured in points.
+    ''' </summary>
+    Friend Shared Sub PrintText(g As Graphics, text As String, font As Font, rect As RectangleF, align As StringAlignment)
+        Dim unit As GraphicsUnit = g.PageUnit
+        g.PageUnit = GraphicsUnit.Point
+        rect = New RectangleF(rect.X * 0.72F, rect.Y * 0.72F, rect.Width * 0.72F, rect.Height * 0.72F)
+        Dim lines() As String = text.Replace(ControlChars.CrLf, ControlChars.Lf).Split(ControlChars.Lf)
+        Dim lineHeight As Single = font.GetHeight(g)
+        Dim shown As Integer = Math.Max(1, Math.Min(lines.Length, CInt(Math.Floor(rect.Height / lineHeight))))
+        Dim y As Single = rect.Y + (rect.Height - shown * lineHeight) / 2
+        For i As Integer = 0 To shown - 1
+            Dim line As String = lines(i)
+            Do While line.Length > 1 AndAlso g.MeasureString(line, font).Width > rect.Width
+                line = line.Substring(0, line.Length - 2) & "…"
+            Loop
+            Dim w As Single = g.MeasureString(line, font).Width
+            Dim x As Single = If(align = StringAlignment.Far, rect.Right - w, If(align = StringAlignment.Center, rect.X + (rect.Width - w) / 2, rect.X))
+            g.DrawString(line, font, Brushes.Black, x, y + i * lineHeight)
+        Next
+        g.PageUnit = unit
+    End Sub
+
 
     Private Sub PrintHeaderFooter(g As Graphics, text As String, font As Font, rect As RectangleF, count As Integer)
         If String.IsNullOrEmpty(text) Then Return
         Dim parts() As String = text.Replace("{0}", CStr(_page + 1)).Replace("{1}", CStr(count)).Split(ControlChars.Tab)
         Dim aligns() As StringAlignment = {StringAlignment.Near, StringAlignment.Center, StringAlignment.Far}
         For i As Integer = 0 To Math.Min(parts.Length, 3) - 1
-            Using fmt As New StringFormat With {.Alignment = aligns(i), .LineAlignment = StringAlignment.Center}
-                g.DrawString(parts(i), font, Brushes.Black, rect, fmt)
-            End Using
+            PrintText(g, parts(i), font, rect, aligns(i))
         Next
     End Sub
+
 
 End Class
