@@ -60,7 +60,13 @@ Partial Public Class C1FlexGrid
             End Using
         End If
         If (flags And PrintGridFlags.ShowPreviewDialog) <> 0 Then
+            ' With a preview controller of its own, Mono's preview renders the pages without the
+            ' status dialog that otherwise stops it after a few pages.
+            doc.PrintController = New PreviewPrintController()
             PrintParameters.PrintPreviewDialog.Document = doc
+
+
+
             PrintParameters.PrintPreviewDialog.ShowDialog()
         Else
             doc.Print()
