@@ -430,7 +430,7 @@ Partial Public Class frmKochrezepte
             If My.Computer.FileSystem.FileExists(PfadFotos & pfoto) Then
                 ' Image.FromFile keeps the photo file locked for as long as the image is
                 ' displayed.
-                If pfoto <> "" Then Image1.Image = Image.FromFile(PfadFotos & pfoto)
+                If pfoto <> "" Then Image1.Image = Image.FromFile((PfadFotos & pfoto).Replace("\"c, IO.Path.DirectorySeparatorChar))
                 FotoResize()
             End If
         Else

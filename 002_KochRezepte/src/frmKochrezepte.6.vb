@@ -116,7 +116,7 @@ Partial Public Class frmKochrezepte
                     If pfoto <> "" Then pfoto = PfadFotos & pfoto
 
                     If File.Exists(pfoto) Then
-                        Picture1.Image = Bitmap.FromFile(pfoto)
+                        Picture1.Image = Bitmap.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar))
 
                         If Picture1.Image IsNot Nothing Then
                             'Seitenverhältnis
@@ -143,7 +143,7 @@ Partial Public Class frmKochrezepte
                                 End If
                             End If
 
-                            .SetCellImage(r, 1, Bitmap.FromFile(pfoto))
+                            .SetCellImage(r, 1, Bitmap.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                             .Rows(r).HeightDisplay = CInt(ZeilenHoehe)
 
                             ' The photo column only ever widens, so it ends as wide as the widest

@@ -82,11 +82,9 @@ Partial Public Class frmKochrezepte
     ''' </summary>
     Dim PfadNewFoto As String
 
-    Dim ListEdit As Boolean 'neues Rezept
     Dim edLbl As Boolean
-    Dim newItem As Boolean
-    Dim AlteHoehe As Single
     Dim grpAusw As Boolean
+
     ''' <summary>
     ''' Both form references stay Nothing until they are assigned. A form opened with Show is
     ''' disposed when the user closes it, so the reference kept here can still point to that

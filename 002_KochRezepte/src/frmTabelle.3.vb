@@ -234,7 +234,7 @@ Partial Public Class frmTabelle
                     ' or new height.
                     If Not pfoto = "" Then pfoto = PfadFotos & pfoto
                     If File.Exists(pfoto) Then
-                        Picture1.Image = Image.FromFile(pfoto)
+                        Picture1.Image = Image.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar))
                         If Not Picture1.Image Is Nothing Then
                             ' The longer side follows the aspect ratio and the shorter side gets
                             ' the fixed size. For example, an 800x600 photo has a ratio of 1.333.
@@ -262,7 +262,7 @@ Partial Public Class frmTabelle
                             End If
                             ' The grid gets its own image loaded from the file. Picture1 only
                             ' serves to measure the aspect ratio.
-                            grdTabelle.SetCellImage(i, 1, Image.FromFile(pfoto))
+                            grdTabelle.SetCellImage(i, 1, Image.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                             .Rows(i).HeightDisplay = CInt(newHeight)
                             ' The photo column only grows inside this loop. It ends up as wide as
                             ' the widest scaled photo, and never narrower than the 45 set above.

@@ -68,7 +68,7 @@ Public Class frmTabelleKalorien
         lblMeldung.Text = "In Spalte [Eingabe Gramm] geben Sie ein, wieviel Gramm Sie von den Zutaten benötigen." & Chr(13) & Chr(10) & "Bestätigen Sie Ihre Eingaben mit [ENTER]"
     End Sub
 
-    Private Sub LadeVariablen()
+    Friend Sub LadeVariablen()
         cal(1, 0) = "Ananas" : cal(1, 1) = 95
         cal(2, 0) = "Äpfel" : cal(2, 1) = 50
         cal(3, 0) = "Apfelsinen" : cal(3, 1) = 44

@@ -1,0 +1,142 @@
+' Stand-in for the commercial word-processing control TX Text Control, which no registry serves.
+' It is a whole editor, so this is a plain stand-in: a RichTextBox with the members that
+' Rezept-Verwaltung calls, each doing the plain version of its work on the text.
+Imports System.Drawing.Printing
+
+Public Enum StreamType
+    RichTextFormat
+End Enum
+
+Public Enum ViewMode
+    Normal
+End Enum
+
+''' <summary>The page margins of the document (kept, the stand-in prints with the document's margins).</summary>
+Public Class PageMargins
+    Public Property Top As Double
+    Public Property Bottom As Double
+    Public Property Left As Double
+    Public Property Right As Double
+End Class
+
+Public Class ImageEventArgs
+    Inherits EventArgs
+End Class
+
+''' <summary>One line of the text.</summary>
+Public Class Line
+    Public ReadOnly Property Text As String
+
+    Friend Sub New(text As String)
+        Me.Text = text
+    End Sub
+End Class
+
+''' <summary>
+''' The lines of the text, numbered from 1; Count is one more than the number of lines, so that
+''' "For i = 1 To Lines.Count - 1" reaches every line.
+''' </summary>
+Public Class LineCollection
+    Private ReadOnly _lines() As String
+
+    Friend Sub New(text As String)
+        _lines = text.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
+    End Sub
+
+    Public ReadOnly Property Count As Integer
+        Get
+            Return _lines.Length + 1
+        End Get
+    End Property
+
+    Default Public ReadOnly Property Item(number As Integer) As Line
+        Get
+            Return New Line(_lines(number - 1))
+        End Get
+    End Property
+End Class
+
+Public Class TextControl
+    Inherits RichTextBox
+
+    Public Property AllowDrag As Boolean
+    Public Property ViewMode As ViewMode
+    Public ReadOnly Property PageMargins As New PageMargins()
+
+    ' Raised by the real control when an image in the text is moved, sized or deleted; the
+    ' stand-in shows no images.
+    Public Event ImageMoved(ByVal sender As Object, ByVal e As ImageEventArgs)
+    Public Event ImageSized(ByVal sender As Object, ByVal e As ImageEventArgs)
+    Public Event ImageDeleted(ByVal sender As Object, ByVal e As ImageEventArgs)
+
+    Private _printLines As Queue(Of String)
+
+    Public Sub Load(path As String, type As StreamType)
+        LoadFile(path, RichTextBoxStreamType.RichText)
+    End Sub
+
+    Public Sub Save(path As String, type As StreamType)
+        SaveFile(path, RichTextBoxStreamType.RichText)
+    End Sub
+
+    Public Shadows ReadOnly Property Lines As LineCollection
+        Get
+            Return New LineCollection(Text)
+        End Get
+    End Property
+
+    ''' <summary>The position of the text from start on, ignoring case; -1 when it is not there.</summary>
+    Public Overloads Function Find(text As String, start As Integer, options As Integer) As Integer
+        If start > Me.Text.Length Then Return -1
+        Return Me.Text.IndexOf(text, start, StringComparison.CurrentCultureIgnoreCase)
+    End Function
+
+    ''' <summary>Prints the text on the document's printer, over as many pages as it needs.</summary>
+    Public Sub Print(document As PrintDocument)
+        _printLines = Nothing
+        AddHandler document.PrintPage, AddressOf PrintPage
+        Try
+            document.Print()
+        Finally
+            RemoveHandler document.PrintPage, AddressOf PrintPage
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Prints the lines, wrapped at the margins, that fit on the page. Mono's printing misplaces
+    ''' text drawn in hundredths of an inch, so the page is drawn in points.
+    ''' </summary>
+    Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
+        Dim g As Graphics = e.Graphics
+        g.PageUnit = GraphicsUnit.Point
+        Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        If _printLines Is Nothing Then _printLines = New Queue(Of String)(Wrap(g, area.Width))
+        Dim y As Single = area.Y
+        Dim lineHeight As Single = Font.GetHeight(g)
+        Do While _printLines.Count > 0 AndAlso y + lineHeight <= area.Bottom
+            g.DrawString(_printLines.Dequeue(), Font, Brushes.Black, area.X, y)
+            y += lineHeight
+        Loop
+        e.HasMorePages = _printLines.Count > 0
+    End Sub
+
+    ''' <summary>The lines of the text, each broken between words into lines of the width.</summary>
+    Private Function Wrap(g As Graphics, width As Single) As List(Of String)
+        Dim result As New List(Of String)
+        For Each paragraph As String In Text.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
+            Dim line As String = ""
+            For Each word As String In paragraph.Split(" "c)
+                Dim candidate As String = If(line = "", word, line & " " & word)
+                If line <> "" AndAlso g.MeasureString(candidate, Font).Width > width Then
+                    result.Add(line)
+                    line = word
+                Else
+                    line = candidate
+                End If
+            Next
+            result.Add(line)
+        Next
+        Return result
+    End Function
+
+End Class
