@@ -232,7 +232,24 @@ Public Module Ui
         End Using
     End Function
 
+    ''' <summary>
+    ''' Runs a backup (the menu item) into a new folder, answering its dialogs, and returns the
+    ''' weekday folder that it made there.
+    ''' </summary>
+    Public Function Sichern(menu As ToolStripMenuItem) As String
+        Dim ziel As String = Path.Combine(Path.GetTempPath(), "sicherung-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(ziel)
+        PickFolder(ziel)
+        Reply(DialogResult.OK)
+        Reply(DialogResult.OK)
+        menu.PerformClick()
+        Dim tag As String = Directory.GetDirectories(ziel).Single()
+        Assert.Contains(Path.GetFileName(tag), {"Montag", "Dienstag", "Mittwoch", "Donnerstag", "Freitag", "Samstag", "Sonntag"})
+        Return tag
+    End Function
+
     ''' <summary>Clicks the print button of a print preview.</summary>
+
     Public Sub PrintFromPreview(d As PrintPreviewDialog)
         Dim bar As ToolBar = d.Controls.OfType(Of ToolBar)().First()
         GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})

@@ -71,9 +71,20 @@ Public Class TextControl
 
     Private _printLines As Queue(Of String)
 
+    ''' <summary>
+    ''' Loads an RTF file. Mono's RichTextBox reads the closing paragraph mark of the last line as
+    ''' one more line, so that line break is taken off again and loading what was saved gives the
+    ''' same text.
+    ''' </summary>
     Public Sub Load(path As String, type As StreamType)
         LoadFile(path, RichTextBoxStreamType.RichText)
+        If Text.EndsWith(ControlChars.Lf) Then
+            [Select](TextLength - 1, 1)
+            SelectedText = ""
+            [Select](0, 0)
+        End If
     End Sub
+
 
     Public Sub Save(path As String, type As StreamType)
         SaveFile(path, RichTextBoxStreamType.RichText)
