@@ -372,8 +372,7 @@ Public Class EinkaufszettelTests
                 Frisch(Zeile("1", "Stck", "Brot", "Bäcker", "2", False, False, 2), Zeile("1", "Kg", "Äpfel", "Markt", "1", False, False, 3))
                 Dim f As frmEinkaufszettel = Starten()
                 Dim tag As String = Sichern(f.mnuSicherung)
-                Assert.True
-(File.Exists(Path.Combine(tag, "TabelleLebensmittel.dat")))
+                Assert.True(File.Exists(Path.Combine(tag, "TabelleLebensmittel.dat")))
                 Weg(f)
                 File.WriteAllText(Liste, "", Text.Encoding.Unicode)
                 ' The restore ends the program by closing the form; a form that was never shown

@@ -288,8 +288,7 @@ Public Class RezeptVerwaltungTests
         Run(Sub()
                 Dim f As frmKochrezepte = MitRezept()
                 Dim tag As String = Sichern(f.mnuSicherung)
-                Assert.Contains
-("Apfelkuchen", File.ReadAllText(Path.Combine(tag, "Daten", "Test.dat"), Text.Encoding.Unicode))
+                Assert.Contains("Apfelkuchen", File.ReadAllText(Path.Combine(tag, "Daten", "Test.dat"), Text.Encoding.Unicode))
                 f.Close()
             End Sub)
     End Sub
