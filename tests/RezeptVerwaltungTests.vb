@@ -27,7 +27,7 @@ Public Class RezeptVerwaltungTests
         For i As Integer = 0 To felder.Length - 1 Step 2
             zellen(CInt(felder(i)) - 1) = CStr(felder(i + 1))
         Next
-        Return String.Join(vbTab, zellen.Select(Function(z) If(z, "")))
+        Return String.Join(vbTab, zellen.Select(Function(z) If(z Is Nothing OrElse z.IndexOfAny({CChar(vbTab), CChar(vbLf), """"c}) < 0, If(z, ""), """" & z.Replace("""", """""") & """")))
     End Function
 
     Friend Shared Sub Datenbank(name As String, ParamArray rezepte() As String)

@@ -108,9 +108,9 @@ Public Class frmExtras
         Dim result As String = to_ & "?subject=" & subject & "&body=" & body
 
 
-        Process.Start("mailto: " & result)
-        ' Shows the exact link handed to the mail client.
+        ' Shows the exact link handed to the mail client, before the mail client is asked.
         TextBox3.Text = "mailto: " & result
+        Process.Start("mailto: " & result)
 
 
     End Sub

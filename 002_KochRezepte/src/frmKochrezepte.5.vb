@@ -192,7 +192,7 @@ Partial Public Class frmKochrezepte
                 List1.Styles.Alternate.BackColor = lblCyan.BackColor
             Case "gelb"
                 List1.Styles.Alternate.BackColor = lblYellow.BackColor
-            Case "Withe"
+            Case "White"
                 List1.Styles.Alternate.BackColor = System.Drawing.Color.White
             ' Any unrecognised TabColor falls back to lblWithe's background.
             Case Else : List1.Styles.Alternate.BackColor = lblWithe.BackColor

@@ -384,17 +384,17 @@ Partial Public Class frmKochrezepte
         TabColor = "Lavender"
     End Sub
 
-    Private Sub lblCyan_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub lblCyan_MouseClick(sender As Object, e As MouseEventArgs) Handles lblCyan.MouseClick
         List1.Styles.Alternate.BackColor = lblCyan.BackColor
         TabColor = "Cyan"
     End Sub
 
-    Private Sub lblYellow_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub lblYellow_MouseClick(sender As Object, e As MouseEventArgs) Handles lblYellow.MouseClick
         List1.Styles.Alternate.BackColor = lblYellow.BackColor
         TabColor = "gelb"
     End Sub
 
-    Private Sub lblWithe_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub lblWithe_MouseClick(sender As Object, e As MouseEventArgs) Handles lblWithe.MouseClick
         List1.Styles.Alternate.BackColor = Color.White
         TabColor = "White"
     End Sub

@@ -158,7 +158,7 @@ Partial Public Class frmKochrezepte
 			End If
 			' The alternate row tint is set to white so the Excel file carries no coloured rows.
 			' It is restored from the label colours after saving.
-			If Gobale_Variablen.TabColor <> "Withe" Then
+			If Gobale_Variablen.TabColor <> "White" Then
 				List1.Styles.Alternate.BackColor = Color.White
 			End If
 			' IncludeFixedCells exports the header row and column 0 as well, and OpenXml writes

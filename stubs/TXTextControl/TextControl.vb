@@ -96,6 +96,86 @@ Public Class TextControl
         End Get
     End Property
 
+#Region "Plain versions of the editing commands"
+
+    ' The lines here are the paragraphs of the text, ended by line feeds (a RichTextBox keeps no CR).
+    Private Function LineOf(index As Integer) As Integer
+        Return Text.Substring(0, Math.Min(index, TextLength)).Count(Function(c) c = ControlChars.Lf)
+    End Function
+
+    Private Function LineStart(line As Integer) As Integer
+        Dim start As Integer = 0
+        For i As Integer = 1 To line
+            start = Text.IndexOf(ControlChars.Lf, start) + 1
+        Next
+        Return start
+    End Function
+
+    Private Function LineText(line As Integer) As String
+        Return Text.Split(ControlChars.Lf)(line)
+    End Function
+
+    ''' <summary>Replaces the lines first to last (line breaks excluded) by the new lines.</summary>
+    Private Sub ReplaceLines(first As Integer, last As Integer, lines() As String)
+        Dim start As Integer = LineStart(first)
+        [Select](start, LineStart(last) + LineText(last).Length - start)
+        SelectedText = String.Join(ControlChars.Lf, lines)
+    End Sub
+
+    ''' <summary>Bullets: each selected line begins with "• ", or loses it when all have one.</summary>
+    Public Sub ToggleBullets()
+        Dim first As Integer = LineOf(SelectionStart), last As Integer = LineOf(SelectionStart + SelectionLength)
+        Dim lines As New List(Of String)
+        For i As Integer = first To last
+            lines.Add(LineText(i))
+        Next
+        Dim all As Boolean = lines.TrueForAll(Function(l) l.StartsWith("• "))
+        ReplaceLines(first, last, lines.Select(Function(l) If(all, l.Substring(2), "• " & l)).ToArray())
+    End Sub
+
+    ''' <summary>A picture, which the stand-in cannot show: its file name in brackets at the cursor.</summary>
+    Public Sub InsertImage(path As String)
+        SelectedText = "[Bild: " & IO.Path.GetFileName(path) & "]"
+    End Sub
+
+    ''' <summary>A table as lines of tab-separated cells, inserted at the cursor on lines of its own.</summary>
+    Public Sub InsertTable(rows As Integer, columns As Integer)
+        Dim line As String = New String(ControlChars.Tab, columns - 1)
+        SelectedText = ControlChars.Lf & String.Join(ControlChars.Lf, Enumerable.Repeat(line, rows)) & ControlChars.Lf
+    End Sub
+
+    ''' <summary>A table row with the cells of the current line, below or above it.</summary>
+    Public Sub InsertTableRow(below As Boolean)
+        Dim line As Integer = LineOf(SelectionStart)
+        Dim row As String = New String(ControlChars.Tab, LineText(line).Count(Function(c) c = ControlChars.Tab))
+        ReplaceLines(line, line, If(below, {LineText(line), row}, {row, LineText(line)}))
+    End Sub
+
+    ''' <summary>Merges the cell at the cursor with the next one: the tab between them goes.</summary>
+    Public Sub MergeCells()
+        Dim line As Integer = LineOf(SelectionStart)
+        Dim tab As Integer = LineText(line).IndexOf(ControlChars.Tab, SelectionStart - LineStart(line))
+        If tab < 0 Then Return
+        [Select](LineStart(line) + tab, 1)
+        SelectedText = ""
+    End Sub
+
+    ''' <summary>Selects the table at the cursor: the lines around it that hold tabs.</summary>
+    Public Sub SelectTable()
+        Dim first As Integer = LineOf(SelectionStart), last As Integer = first
+        If Not LineText(first).Contains(ControlChars.Tab) Then Return
+        Dim count As Integer = Text.Split(ControlChars.Lf).Length
+        Do While first > 0 AndAlso LineText(first - 1).Contains(ControlChars.Tab)
+            first -= 1
+        Loop
+        Do While last + 1 < count AndAlso LineText(last + 1).Contains(ControlChars.Tab)
+            last += 1
+        Loop
+        [Select](LineStart(first), LineStart(last) + LineText(last).Length - LineStart(first))
+    End Sub
+
+#End Region
+
     ''' <summary>The position of the text from start on, ignoring case; -1 when it is not there.</summary>
     Public Overloads Function Find(text As String, start As Integer, options As Integer) As Integer
         If start > Me.Text.Length Then Return -1
@@ -134,7 +214,7 @@ Public Class TextControl
     ''' <summary>The lines of the text, each broken between words into lines of the width.</summary>
     Private Function Wrap(g As Graphics, width As Single) As List(Of String)
         Dim result As New List(Of String)
-        For Each paragraph As String In Text.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
+        For Each paragraph As String In Text.Split(ControlChars.Lf)
             Dim line As String = ""
             For Each word As String In paragraph.Split(" "c)
                 Dim candidate As String = If(line = "", word, line & " " & word)
