@@ -239,4 +239,199 @@ Public Class HauptfensterTests
             End Sub)
     End Sub
 
+    ''' <summary>Puts the focus into the text control, with the characters from start selected.</summary>
+    Private Shared Sub Markieren(t As TXTextControl.TextControl, start As Integer, laenge As Integer)
+        t.Focus()
+        t.Select(start, laenge)
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub TextToolbarUndMenues_AufBeidenTexten()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept(Zutaten, "Mehl" & vbLf & "Zucker", Zubereitung, "Ruehren")
+                Dim z As TXTextControl.TextControl = f.txTextZutaten, b As TXTextControl.TextControl = f.txTextZubereitung
+                Markieren(z, 0, 4)
+                Confirm(Of FontDialog)(Sub(d) d.Font = New Font("Arial", 20, FontStyle.Bold))
+                f.tlbFont.PerformClick()
+                Markieren(z, 0, 4)
+                Confirm(Of ColorDialog)(Sub(d) d.Color = Color.Red)
+                f.tlbSchriftFarbe.PerformClick()
+                Markieren(z, 5, 6)
+                Confirm(Of ColorDialog)(Sub(d) d.Color = Color.Yellow)
+                f.tlbForColor.PerformClick()
+                Markieren(z, 0, 4)
+                Assert.True(z.SelectionFont.Bold)
+                Assert.Equal(20.0F, z.SelectionFont.Size)
+                Assert.Equal(Color.Red.ToArgb(), z.SelectionColor.ToArgb())
+                Dim rtf As String = File.ReadAllText(Path.Combine(Daten, "RtfDokumente", "Apfelkuchen-Zutaten-7.rtf"))
+                Assert.Contains("\fs40", rtf)
+                Assert.Contains("\red255\green0\blue0", rtf)
+                Markieren(z, 0, 8)
+                f.tlbAufz.PerformClick()
+                Assert.Equal("• Mehl" & vbLf & "• Zucker", z.Text)
+                Markieren(z, z.TextLength, 0)
+                PickFile(Path.Combine(Path.GetTempPath(), "kuchen.png"))
+                f.tlbHoleFoto.PerformClick()
+                Assert.EndsWith("[Bild: kuchen.png]", z.Text)
+                ' A table in the preparation: rows below and above, cells merged, its font set.
+                Markieren(b, b.TextLength, 0)
+                f.tlbTabelleEinfuegen.PerformClick()
+                Assert.Equal("Ruehren" & vbLf & String.Join(vbLf, Enumerable.Repeat(vbTab & vbTab, 3)) & vbLf, b.Text)
+                Markieren(b, 8, 0)
+                f.tlbReiheUnten.PerformClick()
+                Markieren(b, 8, 0)
+                f.btnReiheOben.PerformClick()
+                Assert.Equal(5, b.Text.Split(CChar(vbLf)).Count(Function(l) l = vbTab & vbTab))
+                Markieren(b, 8, 0)
+                f.tlbZellenVerbinden.PerformClick()
+                Assert.Equal(vbTab, b.Text.Split(CChar(vbLf))(1))
+                Markieren(b, 8, 0)
+                Confirm(Of FontDialog)(Sub(d) d.Font = New Font("Arial", 14))
+                f.btnTableEinstellen.PerformClick()
+                Markieren(b, 9, 1)
+                Assert.Equal(14.0F, b.SelectionFont.Size)
+                Markieren(b, 0, 3)
+                f.AuswahlLöschenToolStripMenuItem.PerformClick()
+                Assert.StartsWith("hren", b.Text)
+                ' Cut, copy, paste, undo and redo.
+                Markieren(b, 0, 4)
+                f.tlbCut.PerformClick()
+                Assert.StartsWith(vbLf, b.Text)
+                Markieren(b, 0, 0)
+                f.tlbPaste.PerformClick()
+                Assert.StartsWith("hren", b.Text)
+                Markieren(b, 0, 4)
+                f.tlbCopy.PerformClick()
+                Markieren(b, 4, 0)
+                f._mnuItem_contextMenu_Text_Paste.PerformClick()
+                Assert.StartsWith("hrenhren", b.Text)
+                Dim vorher As String = b.Text
+                Markieren(b, 0, 4)
+                f._mnuItem_contextMenu_Text_Cut.PerformClick()
+                Dim danach As String = b.Text
+                f.tlbUndo.PerformClick()
+                Assert.Equal(vorher, b.Text)
+                f.tlbRedo.PerformClick()
+                Assert.Equal(danach, b.Text)
+                ' Standard font and background of each text; everything cleared.
+                Confirm(Of FontDialog)(Sub(d) d.Font = New Font("Arial", 16))
+                f.mnuFontZubereitung.PerformClick()
+                Assert.Equal(16.0F, b.Font.Size)
+                Confirm(Of ColorDialog)(Sub(d) d.Color = Color.Beige)
+                f.mnuHintgrundZutaten.PerformClick()
+                Assert.Equal(Color.Beige.ToArgb(), z.BackColor.ToArgb())
+                Markieren(z, 0, 0)
+                f.GesamtenTextLöschenToolStripMenuItem.PerformClick()
+                Assert.Equal("", z.Text)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Kalorienrechner_SummenJe100gUndPortion_UebernahmeInsRezept()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept(Portionen, "4", Zutaten, "500 g Kartoffeln" & vbLf & "200 g Butter")
+                Dim werte() As String = Nothing
+                ExpectForm(Of frmTabelleKalorien)(Sub(d)
+                                                      Dim g As C1.Win.C1FlexGrid.C1FlexGrid = d.grdTabelle
+                                                      Dim zeile As Func(Of String, Integer) = Function(n) g.FindRow(n, 1, 0, False, True, False)
+                                                      Assert.Equal(2, Enumerable.Range(1, g.Rows.Count - 1).Count(Function(r) g.Rows(r).Visible))
+                                                      g.Select(zeile("Butter"), 2)
+                                                      Pump()
+                                                      Keys("200{Return}")
+                                                      g.Select(zeile("Kartoffeln"), 2)
+                                                      Pump()
+                                                      Keys("500{Return}")
+                                                      werte = {d.txtBerechnet.Text, d.txtBerechnet100g.Text, d.txtKcalJePortion.Text}
+                                                      d.cmdOK.PerformClick()
+                                                  End Sub)
+                Reply(DialogResult.Yes)
+                f.mnuKalBerechnen.PerformClick()
+                Assert.Equal({"1858 kcal", "265 kcal/100g", "464"}, werte)
+                Assert.Equal("265", f.txtKalorienKcal.Text)
+                Assert.Equal("265", f.List1.GetData(1, Kalorien))
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Email_LinkWirdGebaut_UndLinksBleibenGespeichert()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept(Zutaten, "Mehl")
+                Dim link As String = ""
+                ExpectForm(Of frmExtras)(Sub(d)
+                                             d.TextBox1.Text = "koch@example.org"
+                                             ' Opening the link is the mail client's part, which this machine lacks.
+                                             Assert.Throws(Of ComponentModel.Win32Exception)(Sub() d.Button8.PerformClick())
+                                             link = d.TextBox3.Text
+                                             d.btnClose.PerformClick()
+                                         End Sub)
+                f.mnuEmailSenden.PerformClick()
+                Assert.StartsWith("mailto: koch@example.org?subject=Rezept Apfelkuchen&body=Rezept Apfelkuchen%0a", link)
+                Assert.Contains("Zutaten: %0aMehl%0a", link)
+                ExpectForm(Of frmExtras)(Sub(d)
+                                             d.txtLink_1.Text = "http://rezepte.example"
+                                             d.lblText_1.Text = "Rezeptseite"
+                                             d.btnSaveLinks.PerformClick()
+                                             d.btnClose.PerformClick()
+                                         End Sub)
+                f.mnuProgramme.PerformClick()
+                Dim wieder As String = ""
+                ExpectForm(Of frmExtras)(Sub(d)
+                                             wieder = d.txtLink_1.Text & "|" & d.lblText_1.Text
+                                             d.btnClose.PerformClick()
+                                         End Sub)
+                KochRezepte.My.MyProject.Forms.frmExtras = Nothing
+                f.mnuProgramme.PerformClick()
+                Assert.Equal("http://rezepte.example|Rezeptseite", wieder)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Optionen_FarbeSchriftFettStartfenster_BleibenUeberNeustart()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept()
+                Click(f.lblCyan)
+                Assert.Equal(f.lblCyan.BackColor, f.List1.Styles.Alternate.BackColor)
+                f.mnu12.PerformClick()
+                Assert.Equal(12.0F, f.List1.Font.Size)
+                f.mnu8.PerformClick()
+                f.mnuFontListe.PerformClick()
+                Assert.True(f.List1.Font.Bold)
+                f.mnuAnzStart.PerformClick()
+                f.Close()
+                KochRezepte.My.MyProject.Forms.frmKochrezepte = Nothing
+                f = Starten()
+                Assert.Equal(f.lblCyan.BackColor, f.List1.Styles.Alternate.BackColor)
+                Assert.Equal(8.25F, f.List1.Font.Size)
+                Assert.True(f.List1.Font.Bold)
+                Assert.False(f.mnuAnzStart.Checked)
+                f.mnu10.PerformClick()
+                f.Close()
+                KochRezepte.My.MyProject.Forms.frmKochrezepte = Nothing
+                f = Starten()
+                Assert.Equal(10.0F, f.List1.Font.Size)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Info_UndEinkaufszettelStarten()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept()
+                Dim version As String = ""
+                ExpectForm(Of frmInfo)(Sub(d) version = d.lblVersion.Text)
+                f.mnuInfo.PerformClick()
+                Assert.Matches("^\d+\.\d+\.\d+\.\d+$", version)
+                For Each start As ToolStripItem In {f.mnuEkz, f.tlbEkz}
+                    start.PerformClick()
+                    Assert.NotEmpty(Shell("timeout 20 xdotool search --sync --name LORDETRA-Einkaufszettel"))
+                    Shell("pkill -f Einkaufszettel.exe; sleep 1")
+                Next
+                f.Close()
+            End Sub)
+    End Sub
+
 End Class

@@ -10,9 +10,16 @@ Public Class RezeptVerwaltungTests
     Friend Shared ReadOnly Basis As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "VR-Rezept-Verwaltung")
     Friend Shared ReadOnly Daten As String = Path.Combine(Basis, "Daten")
 
-    ''' <summary>No data yet; the forms that the program keeps as default instances are new.</summary>
+    ''' <summary>
+    ''' No data yet, the options as a new process has them; the forms that the program keeps as
+    ''' default instances are new.
+    ''' </summary>
     Friend Shared Sub Frisch()
         If Directory.Exists(Basis) Then Directory.Delete(Basis, True)
+        TabColor = "Lavender"
+        fName = "Arial"
+        fList = 9
+        fBold = 0
         With KochRezepte.My.MyProject.Forms
             .frmKochrezepte = Nothing
             .frmSplash = Nothing

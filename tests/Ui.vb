@@ -211,12 +211,14 @@ Public Module Ui
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         action()
         Dim until As Date = Now.AddSeconds(30)
+        Dim groesse As Long = -1
         Do While Now < until
             Pump(300)
-            If Directory.Exists(dir) AndAlso Shell("lpstat -o").Trim() = "" Then
-                Dim pdf As String = Directory.GetFiles(dir, "*.pdf").FirstOrDefault()
-                If pdf IsNot Nothing Then Return Shell("pdftotext -layout '" & pdf & "' -")
-            End If
+            Dim pdf As String = If(Directory.Exists(dir), Directory.GetFiles(dir, "*.pdf").FirstOrDefault(), Nothing)
+            If pdf Is Nothing OrElse Shell("lpstat -o").Trim() <> "" Then Continue Do
+            ' The file is read once cups-pdf has finished writing it.
+            If New FileInfo(pdf).Length = groesse Then Return Shell("pdftotext -layout '" & pdf & "' -")
+            groesse = New FileInfo(pdf).Length
         Loop
         Return Nothing
     End Function

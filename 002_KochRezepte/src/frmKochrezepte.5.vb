@@ -257,7 +257,7 @@ Partial Public Class frmKochrezepte
         cmdFind.Height = txtFind.Height
         ' A list font size above 8 switches the list to Arial, replacing the font name set at
         ' load.
-        If fList > 8 Then List1.Font = New System.Drawing.Font("Arial", fList, System.Drawing.FontStyle.Regular)
+        If fList > 8 Then List1.Font = New System.Drawing.Font("Arial", fList, If(fBold = 0, System.Drawing.FontStyle.Regular, System.Drawing.FontStyle.Bold))
 
     End Sub
 

@@ -335,7 +335,7 @@ Partial Public Class frmKochrezepte
         If Not My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\Einkaufszettel.exe") Then
             Exit Sub
         End If
-        Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Einkaufszettel.exe")
+        Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start((My.Application.Info.DirectoryPath & "\Einkaufszettel.exe").Replace("\"c, IO.Path.DirectorySeparatorChar))
     End Sub
 
     Private Sub tlbEkz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbEkz.Click

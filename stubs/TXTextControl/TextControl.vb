@@ -70,6 +70,8 @@ Public Class TextControl
     Public Event ImageDeleted(ByVal sender As Object, ByVal e As ImageEventArgs)
 
     Private _printLines As Queue(Of String)
+    Private ReadOnly _undo As New Stack(Of String), _redo As New Stack(Of String)
+    Private _lastRtf As String, _restoring As Boolean
 
     ''' <summary>
     ''' Loads an RTF file. Mono's RichTextBox reads the closing paragraph mark of the last line as
@@ -78,11 +80,47 @@ Public Class TextControl
     ''' </summary>
     Public Sub Load(path As String, type As StreamType)
         LoadFile(path, RichTextBoxStreamType.RichText)
-        If Text.EndsWith(ControlChars.Lf) Then
-            [Select](TextLength - 1, 1)
-            SelectedText = ""
-            [Select](0, 0)
+        TakeOffLastBreak()
+        _undo.Clear()
+        _redo.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Undo and Redo go back and forth between the texts before and after each change (Mono's own
+    ''' undo leaves out pasted text and mixes up some changes).
+    ''' </summary>
+    Protected Overrides Sub OnTextChanged(e As EventArgs)
+        If Not _restoring Then
+            _undo.Push(_lastRtf)
+            _redo.Clear()
         End If
+        _lastRtf = Rtf
+        MyBase.OnTextChanged(e)
+    End Sub
+
+    Public Shadows Sub Undo()
+        If _undo.Count > 0 Then Restore(_undo.Pop(), _redo)
+    End Sub
+
+    Public Shadows Sub Redo()
+        If _redo.Count > 0 Then Restore(_redo.Pop(), _undo)
+    End Sub
+
+    Private Sub Restore(rtfText As String, other As Stack(Of String))
+        other.Push(_lastRtf)
+        _restoring = True
+        If rtfText Is Nothing Then Text = "" Else Rtf = rtfText
+        TakeOffLastBreak()
+        _restoring = False
+        _lastRtf = Rtf
+    End Sub
+
+    ''' <summary>Mono reads the closing paragraph mark of RTF as one more line break; it goes again.</summary>
+    Private Sub TakeOffLastBreak()
+        If Not Text.EndsWith(ControlChars.Lf) Then Return
+        [Select](TextLength - 1, 1)
+        SelectedText = ""
+        [Select](0, 0)
     End Sub
 
 
