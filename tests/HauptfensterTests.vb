@@ -33,16 +33,18 @@ Public Class HauptfensterTests
                     Tippen(felder(i), CStr(10 + i))
                 Next
                 Tippen(f.txtBezeichnung, "Apfeltorte")
-                Tippen(f.txtSchwierigkeit, "Mittel")
                 Tippen(f.lblFrei1, "Backzeit")
                 Tippen(f.txTextZutaten, "Mehl")
                 Tippen(f.txtEinkaufszettel, "Butter")
                 f.txtFind.Focus()
                 Assert.Equal("13", f.List1.GetData(1, Preiskategorie).ToString())
                 Assert.Equal("Backzeit", f.List1.GetData(1, lbl1))
+                Choose(f.txtSchwierigkeit, "Klein")
+                Assert.Equal("Klein", f.List1.GetData(1, Schwierigkeit))
+                Tippen(f.txtSchwierigkeit, "Mittel")
                 ' Text set by the program writes nothing.
                 f.txtFrei2.Text = "nicht geschrieben"
-                f.Close()
+                f.mnuEnde.PerformClick()
                 Pump()
                 Oeffne("Test.dat")
                 f = Starten()
@@ -82,6 +84,9 @@ Public Class HauptfensterTests
                 Assert.True(f.btnAlle.Visible)
                 f.btnAlle.PerformClick()
                 Assert.True(Enumerable.Range(1, 3).All(Function(r) f.List1.Rows(r).Visible))
+                Neu("suppe", "erbsensuppe", "")
+                Click(f.imgNew)
+                Assert.Equal("Apfelkuchen,Erbsensuppe,Kartoffeleintopf,Kirschkuchen", Liste(f))
                 ' The search box goes to the first Bezeichnung that begins with the text.
                 Tippen(f.txtFind, "kar")
                 Assert.Equal("Kartoffeleintopf", f.txtBezeichnung.Text)
@@ -401,7 +406,7 @@ Public Class HauptfensterTests
                 f.mnuFontListe.PerformClick()
                 Assert.True(f.List1.Font.Bold)
                 f.mnuAnzStart.PerformClick()
-                f.Close()
+                f.tlbEnde.PerformClick()
                 KochRezepte.My.MyProject.Forms.frmKochrezepte = Nothing
                 f = Starten()
                 Assert.Equal(f.lblCyan.BackColor, f.List1.Styles.Alternate.BackColor)
@@ -431,6 +436,40 @@ Public Class HauptfensterTests
                     Shell("pkill -f Einkaufszettel.exe; sleep 1")
                 Next
                 f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Wiederherstellen_AusDerSicherung_BeendetDasProgramm()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept()
+                Dim tag As String = Sichern(f.mnuSicherung)
+                f.Close()
+                Datenbank("Test.dat", Rezept(Bezeichnung, "Verloren", Kennung, "8"))
+                Assert.Equal(0, ProzessTests.ImProzess("Wiederherstellen", tag))
+                Assert.Contains("Apfelkuchen", File.ReadAllText(Path.Combine(Daten, "Test.dat"), Text.Encoding.Unicode))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NeueDatenbank_UeberDasStartfenster()
+        Run(Sub()
+                Dim f As frmKochrezepte = MitRezept()
+                f.mnuAnzStart.PerformClick()
+                f.Close()
+                Assert.Equal(0, ProzessTests.ImProzess("NeueDatenbank", ""))
+                ' The start window comes back and makes the new database.
+                KochRezepte.My.MyProject.Forms.frmKochrezepte = Nothing
+                ExpectForm(Of frmSplash)(Sub(d)
+                                             d.txtName.Text = "Zweites"
+                                             d.btnAnlegen.PerformClick()
+                                         End Sub)
+                Neu("suppe", "tomatensuppe", "")
+                f = Starten()
+                Assert.Equal("Tomatensuppe", Liste(f))
+                f.Close()
+                Assert.Contains("Tomatensuppe", File.ReadAllText(Path.Combine(Daten, "Zweites.dat"), Text.Encoding.Unicode))
+                Assert.Contains("Apfelkuchen", File.ReadAllText(Path.Combine(Daten, "Test.dat"), Text.Encoding.Unicode))
             End Sub)
     End Sub
 
