@@ -59,18 +59,6 @@ Public Class EinkaufszettelTests
             End Sub)
     End Sub
 
-    ''' <summary>The middle of a cell on screen (no scrolling), near its left edge.</summary>
-    Private Shared Function Mitte(g As C1FlexGrid, r As Integer, c As Integer) As Point
-        Dim x As Integer = 0, y As Integer = 0
-        For i As Integer = 0 To c - 1
-            x += g.Cols(i).WidthDisplay
-        Next
-        For i As Integer = 0 To r - 1
-            y += g.Rows(i).HeightDisplay
-        Next
-        Return New Point(x + Math.Min(g.Cols(c).WidthDisplay \ 2, 8), y + g.Rows(r).HeightDisplay \ 2)
-    End Function
-
     ''' <summary>Types into a cell the way a user does: the cursor goes there, the editor opens.</summary>
     Private Shared Sub Eintragen(g As C1FlexGrid, r As Integer, c As Integer, text As String)
         g.Select(r, c)

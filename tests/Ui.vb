@@ -43,7 +43,7 @@ Public Module Ui
                          Unexpected.Clear()
                          Try
                              body()
-                             Assert.Empty(Unexpected)
+                             Assert.True(Unexpected.Count = 0, String.Join(vbLf, Unexpected))
                          Catch ex As Exception
                              err = ex
                          Finally
@@ -65,13 +65,13 @@ Public Module Ui
     End Sub
 
     ''' <summary>A real mouse click (xdotool) at the point of the control, its centre by default.</summary>
-    Public Sub Click(c As Control, Optional pt As Point? = Nothing, Optional toPt As Point? = Nothing)
+    Public Sub Click(c As Control, Optional pt As Point? = Nothing, Optional toPt As Point? = Nothing, Optional count As Integer = 1)
         Dim p As Point = c.PointToScreen(If(pt, New Point(c.Width \ 2, c.Height \ 2)))
         If toPt.HasValue Then
             Dim q As Point = c.PointToScreen(toPt.Value)
             Xdotool("mousemove --sync " & p.X & " " & p.Y & " mousedown 1 sleep 0.3 mousemove --sync " & q.X & " " & q.Y & " sleep 0.3 mouseup 1")
         Else
-            Xdotool("mousemove --sync " & p.X & " " & p.Y & " click 1")
+            Xdotool("mousemove --sync " & p.X & " " & p.Y & " click --repeat " & count & " --delay 80 1")
         End If
     End Sub
 
@@ -100,6 +100,18 @@ Public Module Ui
         Pump(300)
     End Sub
 
+
+    ''' <summary>The middle of a grid's cell on screen (no scrolling), near its left edge.</summary>
+    Public Function Mitte(g As C1.Win.C1FlexGrid.C1FlexGrid, r As Integer, c As Integer) As Point
+        Dim x As Integer = 0, y As Integer = 0
+        For i As Integer = 0 To c - 1
+            x += g.Cols(i).WidthDisplay
+        Next
+        For i As Integer = 0 To r - 1
+            y += g.Rows(i).HeightDisplay
+        Next
+        Return New Point(x + Math.Min(g.Cols(c).WidthDisplay \ 2, 8), y + g.Rows(r).HeightDisplay \ 2)
+    End Function
 
     ''' <summary>Chooses an item of a combo box with the mouse: its arrow, then the item in the list.</summary>
     Public Sub Choose(combo As ComboBox, item As String)

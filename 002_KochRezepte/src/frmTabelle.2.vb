@@ -148,8 +148,8 @@ End Sub
        Else
            ' With no options file yet, one is created so later loads find it.
            tSize = 9
-           fName = "Arial"
-           fBold = False
+           tName = "Arial"
+           tBold = False
            Try
                FileOpen(itemp1, sPfad, OpenMode.Output)
                WriteLine(itemp1, tName, tSize, tBold)

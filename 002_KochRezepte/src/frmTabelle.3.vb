@@ -331,7 +331,7 @@ Partial Public Class frmTabelle
     End Sub
 
     ' einblenden aller Fotos in der Tabelle
-    Private Sub tlbMitFotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbMitFotos.Click
+    Private Sub tlbMitFotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbMitFotos.Click, mnuFotosTab.Click
         grdTabelle.Cols(1).Visible = True
         Call ResizePicture()
         tlbMitFotos.Enabled = False
@@ -344,7 +344,7 @@ Partial Public Class frmTabelle
         mnuAlleSpalten.Enabled = False
     End Sub
 
-    Private Sub tlbOhneFotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbOhneFotos.Click
+    Private Sub tlbOhneFotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbOhneFotos.Click, mnuFotosAusblenden.Click
         grdTabelle.Cols(1).Visible = False
         Dim i As Integer = 0
         For i = 1 To grdTabelle.Rows.Count - 1
@@ -360,8 +360,11 @@ Partial Public Class frmTabelle
         picMinus.Visible = False
     End Sub
 
+    ''' <summary>Die Häkchen der Spaltenmenüs zeigen, welche Spalten zu sehen sind.</summary>
     Private Sub SpaltenEinAus()
-
+        For Each m As KeyValuePair(Of ToolStripMenuItem, Integer) In SpaltenMenues()
+            m.Key.Checked = grdTabelle.Cols(m.Value).Visible
+        Next
     End Sub
 #End Region
 

@@ -225,7 +225,7 @@ Partial Public Class frmTabelle
 
     End Sub
 
-    Private Sub cboSortieren_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSortieren.DropDownClosed
+    Private Sub cboSortieren_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSortieren.DropDownClosed, cboSortieren.SelectionChangeCommitted
         Dim i As Integer = 0
         Dim sort As SortFlags = SortFlags.Ascending
         i = cboSortieren.SelectedIndex
@@ -238,8 +238,8 @@ Partial Public Class frmTabelle
             ' Sorts on the range of columns from Bezeichnung through Kategorie as keys.
             grdTabelle.Sort(sort, Gobale_Variablen.Bezeichnung, Gobale_Variablen.Kategorie)
         ElseIf i = Gobale_Variablen.Kategorie Then
-            grdTabelle.Cols(26).Sort = SortFlags.Ascending
-            grdTabelle.Sort(sort, 26, 26)
+            grdTabelle.Cols(Gobale_Variablen.Kategorie).Sort = SortFlags.Ascending
+            grdTabelle.Sort(sort, Gobale_Variablen.Kategorie, Gobale_Variablen.Kategorie)
         ElseIf i = Gobale_Variablen.LandRegion Then
             grdTabelle.Cols(i).Sort = SortFlags.Ascending
             grdTabelle.Sort(sort, Gobale_Variablen.LandRegion)

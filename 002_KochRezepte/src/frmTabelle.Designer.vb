@@ -801,7 +801,6 @@ Partial Class frmTabelle
         Me.txtFind.Size = New System.Drawing.Size(121, 15)
         Me.txtFind.TabIndex = 173
         Me.ToolTip1.SetToolTip(Me.txtFind, "Suchen")
-        Me.txtFind.Visible = False
         Me.txtFind.WordWrap = False
         '
         'frmTabelle

@@ -205,10 +205,10 @@ Partial Public Class C1FlexGrid
         Dim y As Single = rect.Y + (rect.Height - shown * lineHeight) / 2
         For i As Integer = 0 To shown - 1
             Dim line As String = lines(i)
-            Do While line.Length > 1 AndAlso g.MeasureString(line, font).Width > rect.Width
+            Do While line.Length > 1 AndAlso g.MeasureString(line, font, PointF.Empty, StringFormat.GenericTypographic).Width > rect.Width
                 line = line.Substring(0, line.Length - 2) & "…"
             Loop
-            Dim w As Single = g.MeasureString(line, font).Width
+            Dim w As Single = g.MeasureString(line, font, PointF.Empty, StringFormat.GenericTypographic).Width
             Dim x As Single = If(align = StringAlignment.Far, rect.Right - w, If(align = StringAlignment.Center, rect.X + (rect.Width - w) / 2, rect.X))
             g.DrawString(line, font, Brushes.Black, x, y + i * lineHeight)
         Next
