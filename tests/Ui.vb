@@ -14,6 +14,7 @@ Public Module Ui
     Private ReadOnly Answers As New Queue(Of Func(Of Form, Boolean))
     Private ReadOnly Handled As New HashSet(Of Form)
     Private WithEvents Watch As System.Windows.Forms.Timer
+    Private LetzterKlick As Date
     ''' <summary>The texts of the message boxes shown since the test began.</summary>
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Dialogs that opened with no answer queued.</summary>
@@ -66,6 +67,11 @@ Public Module Ui
 
     ''' <summary>A real mouse click (xdotool) at the point of the control, its centre by default.</summary>
     Public Sub Click(c As Control, Optional pt As Point? = Nothing, Optional toPt As Point? = Nothing, Optional count As Integer = 1)
+        ' Two clicks closer than the double-click time would count as one double-click.
+        Do While Now < LetzterKlick.AddMilliseconds(700)
+            Pump(50)
+        Loop
+        LetzterKlick = Now
         Dim p As Point = c.PointToScreen(If(pt, New Point(c.Width \ 2, c.Height \ 2)))
         If toPt.HasValue Then
             Dim q As Point = c.PointToScreen(toPt.Value)
