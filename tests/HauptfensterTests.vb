@@ -35,7 +35,7 @@ Public Class HauptfensterTests
                 Tippen(f.txtBezeichnung, "Apfeltorte")
                 Tippen(f.lblFrei1, "Backzeit")
                 Tippen(f.txTextZutaten, "Mehl")
-                Tippen(f.txtEinkaufszettel, "Butter")
+                Tippen(f.txtEinkaufszettel, "Butter{Return}Milch")
                 f.txtFind.Focus()
                 Assert.Equal("13", f.List1.GetData(1, Preiskategorie).ToString())
                 Assert.Equal("Backzeit", f.List1.GetData(1, lbl1))
@@ -54,7 +54,8 @@ Public Class HauptfensterTests
                 Assert.Equal("Backzeit", f.lblFrei1.Text)
                 Assert.Equal("", f.txtFrei2.Text)
                 Assert.Equal("Mehl", f.txTextZutaten.Text)
-                Assert.Equal("Butter", f.txtEinkaufszettel.Text.Trim())
+                ' The shopping list's lines stay together in one cell of the database.
+                Assert.Equal({"Butter", "Milch"}, f.txtEinkaufszettel.Lines.Where(Function(l) l <> "").ToArray())
                 f.Close()
             End Sub)
     End Sub
