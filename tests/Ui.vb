@@ -106,7 +106,6 @@ Public Module Ui
         Pump(300)
     End Sub
 
-
     ''' <summary>The middle of a grid's cell on screen (no scrolling), near its left edge.</summary>
     Public Function Mitte(g As C1.Win.C1FlexGrid.C1FlexGrid, r As Integer, c As Integer) As Point
         Dim x As Integer = 0, y As Integer = 0
@@ -126,7 +125,6 @@ Public Module Ui
         Click(combo, New Point(combo.Width - 8, combo.Height \ 2))
         Click(combo, New Point(20, combo.Height + combo.ItemHeight * i + combo.ItemHeight \ 2))
     End Sub
-
 
     ''' <summary>Queues the answer for the next dialog: it returns True once it has closed the form.</summary>
 
@@ -161,7 +159,6 @@ Public Module Ui
                    Return True
                End Function)
     End Sub
-
 
     ''' <summary>The common dialog (folder, colour, font, print ...) that a dialog form stands for.</summary>
     Public Function Owner(f As Form) As CommonDialog
@@ -219,7 +216,6 @@ Public Module Ui
         Next
     End Sub
 
-
     ''' <summary>
     ''' Runs the action and returns the text of the PDF that the printer stand-in (cups-pdf) writes
     ''' for it into ~/PDF of the user as the system knows him; Nothing when none comes in 30 s.
@@ -240,7 +236,6 @@ Public Module Ui
         Loop
         Return Nothing
     End Function
-
 
     ''' <summary>The output of a shell command.</summary>
     Public Function Shell(command As String) As String
@@ -276,7 +271,6 @@ Public Module Ui
     End Sub
 
     ''' <summary>The text of a message box, Nothing for other forms.</summary>
-
 
     Private Function TextOf(f As Form) As String
         Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)

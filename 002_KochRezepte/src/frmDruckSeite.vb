@@ -87,7 +87,6 @@ Public Class frmDruckSeite
         Return doc
     End Function
 
-
     ''' <summary>Die Zeilen, jede zwischen den Wörtern in Zeilen der Breite umbrochen.</summary>
     Private Shared Function Umbrechen(ByVal g As Graphics, ByVal zeilen As List(Of String), ByVal schrift As Font, ByVal breite As Single) As List(Of String)
         Dim ergebnis As New List(Of String)

@@ -21,7 +21,6 @@ Public Class GridPrinter
     End Sub
 End Class
 
-
 Partial Public Class C1FlexGrid
 
     Public ReadOnly Property PrintParameters As New GridPrinter()
@@ -64,8 +63,6 @@ Partial Public Class C1FlexGrid
             ' status dialog that otherwise stops it after a few pages.
             doc.PrintController = New PreviewPrintController()
             PrintParameters.PrintPreviewDialog.Document = doc
-
-
 
             PrintParameters.PrintPreviewDialog.ShowDialog()
         Else
@@ -215,7 +212,6 @@ Partial Public Class C1FlexGrid
         g.PageUnit = unit
     End Sub
 
-
     Private Sub PrintHeaderFooter(g As Graphics, text As String, font As Font, rect As RectangleF, count As Integer)
         If String.IsNullOrEmpty(text) Then Return
         Dim parts() As String = text.Replace("{0}", CStr(_page + 1)).Replace("{1}", CStr(count)).Split(ControlChars.Tab)
@@ -224,6 +220,5 @@ Partial Public Class C1FlexGrid
             PrintText(g, parts(i), font, rect, aligns(i))
         Next
     End Sub
-
 
 End Class

@@ -123,7 +123,6 @@ Public Class TextControl
         [Select](0, 0)
     End Sub
 
-
     Public Sub Save(path As String, type As StreamType)
         SaveFile(path, RichTextBoxStreamType.RichText)
     End Sub
