@@ -171,7 +171,7 @@ End Class
 Public Class RowCol
     Friend Grid As C1FlexGrid
     Private _visible As Boolean = True
-    Private _styleDisplay, _styleNew As CellStyle
+    Private _styleDisplay As CellStyle
     Public Property Selected As Boolean
     Public Property DataType As Type
     Public Property Format As String
@@ -201,7 +201,7 @@ Public Class RowCol
 
     Public ReadOnly Property StyleNew As CellStyle
         Get
-            Return If(_styleNew, StyleDisplay)
+            Return StyleDisplay
         End Get
     End Property
 End Class
