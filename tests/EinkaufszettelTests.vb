@@ -112,6 +112,8 @@ Public Class EinkaufszettelTests
                 Assert.Equal("Brot,Wurst", sichtbar())
                 f.btnAlle.PerformClick()
                 Assert.Equal("Äpfel,Brot,Wurst", sichtbar())
+                ' All rows fit: none stays hidden above the top.
+                Assert.Equal(1, g.TopRow)
                 f.tlbMetzger.PerformClick()
                 Assert.Equal("Wurst", sichtbar())
                 Assert.False(f.mnuDelArtikel.Enabled)
@@ -173,6 +175,11 @@ Public Class EinkaufszettelTests
                 Assert.Equal("Weitersuchen", f.cmdFind.Text)
                 f.cmdFind.PerformClick()
                 Assert.Equal(3, f.TabLebensmittel.Row)
+                ' A new word typed after a hit is searched from the top again.
+                f.txtFind.Focus()
+                Keys("{ctrl+a}milch")
+                f.cmdFind.PerformClick()
+                Assert.Equal(2, f.TabLebensmittel.Row)
                 Weg(f)
             End Sub)
     End Sub
@@ -361,6 +368,13 @@ Public Class EinkaufszettelTests
                 Dim f As frmEinkaufszettel = Starten()
                 Dim tag As String = Sichern(f.mnuSicherung)
                 Assert.True(File.Exists(Path.Combine(tag, "TabelleLebensmittel.dat")))
+                ' The data folder itself is no target: it would be copied into itself.
+                PickFolder(Daten)
+                Reply(DialogResult.OK)
+                Reply(DialogResult.OK)
+                f.mnuSicherung.PerformClick()
+                Assert.Contains(Messages, Function(m) m.StartsWith("Quellpfad und Zielpfad sind identisch!"))
+                Assert.Empty(Directory.GetDirectories(Daten))
                 Weg(f)
                 File.WriteAllText(Liste, "", Text.Encoding.Unicode)
                 ' The restore ends the program by closing the form; a form that was never shown

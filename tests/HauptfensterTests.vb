@@ -66,6 +66,7 @@ Public Class HauptfensterTests
                 Dim f As frmKochrezepte = MitDrei()
                 Click(f.imgLast)
                 Assert.Equal("Kirschkuchen", f.txtBezeichnung.Text)
+                Assert.Equal(1, f.List1.TopRow)
                 Click(f.imgPrev)
                 Assert.Equal("Kartoffeleintopf", f.txtBezeichnung.Text)
                 Click(f.imgFirst)
@@ -276,8 +277,12 @@ Public Class HauptfensterTests
                 Markieren(z, 0, 8)
                 f.tlbAufz.PerformClick()
                 Assert.Equal("• Mehl" & vbLf & "• Zucker", z.Text)
+                Dim bild As String = Path.Combine(Path.GetTempPath(), "kuchen.png")
+                Using bmp As New Bitmap(60, 40)
+                    bmp.Save(bild, Imaging.ImageFormat.Png)
+                End Using
                 Markieren(z, z.TextLength, 0)
-                PickFile(Path.Combine(Path.GetTempPath(), "kuchen.png"))
+                PickFile(bild)
                 f.tlbHoleFoto.PerformClick()
                 Assert.EndsWith("[Bild: kuchen.png]", z.Text)
                 ' A table in the preparation: rows below and above, cells merged, its font set.

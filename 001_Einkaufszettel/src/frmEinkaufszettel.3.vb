@@ -538,6 +538,7 @@ Partial Public Class frmEinkaufszettel
 
     Private Sub txtFind_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
         cmdFind.Text = "Suchen"
+        wSuch = False
     End Sub
 
     Private Sub txtFind_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFind.MouseClick

@@ -380,6 +380,7 @@ Partial Public Class frmEinkaufszettel
             Case "Friday" : WC = "Freitag"
         End Select
         Dim folder As New FolderBrowserDialog
+        Dim gleich As Boolean
         Directory.SetCurrentDirectory(PfadUser)
         With folder
             .Description = "Legen Sie einen Speicherort für Daten und Einstellungen fest."
@@ -391,6 +392,9 @@ Partial Public Class frmEinkaufszettel
             MessageBox.Show("Ihre Auswahl: " & folder.SelectedPath)
             pSicherung = folder.SelectedPath
             folder.Dispose()
+            ' The chosen folder is compared with the data folder before the weekday is appended,
+            ' as the same folder whatever its separators; then no weekday folder is made.
+            gleich = Path.GetFullPath(pSicherung.Replace("\", "/")).TrimEnd("/"c, "\"c) = Path.GetFullPath(PfadUser.Replace("\", "/")).TrimEnd("/"c, "\"c)
             ' A trailing backslash is added before appending the weekday. For example, "D:\Backup"
             ' becomes "D:\Backup\Montag\".
             If pSicherung.EndsWith("\") = False Then
@@ -398,13 +402,13 @@ Partial Public Class frmEinkaufszettel
             End If
             ' The weekday folder is created before the copy if it does not exist yet.
             pSicherung = pSicherung & WC & "\"
-            If Directory.Exists(pSicherung) = False Then
+            If Not gleich AndAlso Directory.Exists(pSicherung) = False Then
                 Directory.CreateDirectory(pSicherung)
             End If
         Else
             Exit Sub
         End If
-        If PfadUser = pSicherung Then
+        If gleich Then
             MessageBox.Show("Quellpfad und Zielpfad sind identisch!" & vbNewLine & _
                         "Der Ordner kann nicht auf sich selbst kopiert werden.", "Einkaufszettel sichern.", _
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -101,8 +101,10 @@ Partial Public Class C1FlexGrid
             If Cols(c).Visible Then _printCols.Add(c)
         Next
         Dim ps As PageSettings = PrintParameters.PrintDocument.DefaultPageSettings
-        Dim bounds As Rectangle = BodyBounds(New Rectangle(ps.Bounds.X + ps.Margins.Left, ps.Bounds.Y + ps.Margins.Top,
-            ps.Bounds.Width - ps.Margins.Left - ps.Margins.Right, ps.Bounds.Height - ps.Margins.Top - ps.Margins.Bottom))
+        ' Mono's PageSettings.Bounds lies within the margins already: the page is the paper size.
+        Dim paper As Size = If(ps.Landscape, New Size(ps.PaperSize.Height, ps.PaperSize.Width), New Size(ps.PaperSize.Width, ps.PaperSize.Height))
+        Dim bounds As Rectangle = BodyBounds(New Rectangle(ps.Margins.Left, ps.Margins.Top,
+            paper.Width - ps.Margins.Left - ps.Margins.Right, paper.Height - ps.Margins.Top - ps.Margins.Bottom))
 
         Dim scale As Single = PrintScale(bounds)
         Dim room As Single = bounds.Height - FixedHeight() * scale
@@ -191,8 +193,10 @@ Partial Public Class C1FlexGrid
     ''' Draws the lines of the text that fit into the rectangle (hundredths of an inch), each cut to
     ''' its width. Mono's printing leaves out text drawn into a layout rectangle and misplaces text
     ''' drawn at a point in hundredths of an inch, so the text is drawn at points measured in points.
+    ''' Mono draws and measures text in device units whatever the page unit, its font in 96-dpi
+    ''' pixels: the printer's device unit is a point, the preview's a hundredth of an inch.
     ''' </summary>
-    Friend Shared Sub PrintText(g As Graphics, text As String, font As Font, rect As RectangleF, align As StringAlignment)
+    Private Sub PrintText(g As Graphics, text As String, font As Font, rect As RectangleF, align As StringAlignment)
         Dim unit As GraphicsUnit = g.PageUnit
         g.PageUnit = GraphicsUnit.Point
         rect = New RectangleF(rect.X * 0.72F, rect.Y * 0.72F, rect.Width * 0.72F, rect.Height * 0.72F)
@@ -200,15 +204,20 @@ Partial Public Class C1FlexGrid
         Dim lineHeight As Single = font.GetHeight(g)
         Dim shown As Integer = Math.Max(1, Math.Min(lines.Length, CInt(Math.Floor(rect.Height / lineHeight))))
         Dim y As Single = rect.Y + (rect.Height - shown * lineHeight) / 2
+        Dim mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+        Dim device As Single = If(mono AndAlso PrintParameters.PrintDocument.PrintController.IsPreview, 100.0F / 72.0F, 1.0F)
+        Dim drawn As New Font(font.FontFamily, font.Size * If(mono, device * 72.0F / 96.0F, 1.0F), font.Style, font.Unit)
+        Dim measure As Func(Of String, Single) = Function(s) g.MeasureString(s, drawn, PointF.Empty, StringFormat.GenericTypographic).Width / device
         For i As Integer = 0 To shown - 1
             Dim line As String = lines(i)
-            Do While line.Length > 1 AndAlso g.MeasureString(line, font, PointF.Empty, StringFormat.GenericTypographic).Width > rect.Width
+            Do While line.Length > 1 AndAlso measure(line) > rect.Width
                 line = line.Substring(0, line.Length - 2) & "…"
             Loop
-            Dim w As Single = g.MeasureString(line, font, PointF.Empty, StringFormat.GenericTypographic).Width
+            Dim w As Single = measure(line)
             Dim x As Single = If(align = StringAlignment.Far, rect.Right - w, If(align = StringAlignment.Center, rect.X + (rect.Width - w) / 2, rect.X))
-            g.DrawString(line, font, Brushes.Black, x, y + i * lineHeight)
+            g.DrawString(line, drawn, Brushes.Black, x * device, (y + i * lineHeight) * device)
         Next
+        drawn.Dispose()
         g.PageUnit = unit
     End Sub
 
