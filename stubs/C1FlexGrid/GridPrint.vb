@@ -123,7 +123,8 @@ Partial Public Class C1FlexGrid
         Dim group As New List(Of Integer)(fixedCols)
         Dim width As Single = fixedCols.Sum(Function(c) Cols(c).WidthDisplay * scale)
         For Each c As Integer In _printCols.FindAll(Function(k) k >= Cols.Fixed)
-            If width + Cols(c).WidthDisplay * scale > bounds.Width AndAlso group.Count > fixedCols.Count Then
+            ' A hundredth of an inch is left for the rounding of a list fitted to the page width.
+            If width + Cols(c).WidthDisplay * scale > bounds.Width + 1 AndAlso group.Count > fixedCols.Count Then
                 _colGroups.Add(group)
                 group = New List(Of Integer)(fixedCols)
                 width = fixedCols.Sum(Function(k) Cols(k).WidthDisplay * scale)
@@ -194,7 +195,8 @@ Partial Public Class C1FlexGrid
     ''' its width. Mono's printing leaves out text drawn into a layout rectangle and misplaces text
     ''' drawn at a point in hundredths of an inch, so the text is drawn at points measured in points.
     ''' Mono draws and measures text in device units whatever the page unit, its font in 96-dpi
-    ''' pixels: the printer's device unit is a point, the preview's a hundredth of an inch.
+    ''' pixels with the letters' advances rounded: there the text is drawn four times as large and
+    ''' scaled down to the device, a point on the printer and a hundredth of an inch in the preview.
     ''' </summary>
     Private Sub PrintText(g As Graphics, text As String, font As Font, rect As RectangleF, align As StringAlignment)
         Dim unit As GraphicsUnit = g.PageUnit
@@ -205,9 +207,12 @@ Partial Public Class C1FlexGrid
         Dim shown As Integer = Math.Max(1, Math.Min(lines.Length, CInt(Math.Floor(rect.Height / lineHeight))))
         Dim y As Single = rect.Y + (rect.Height - shown * lineHeight) / 2
         Dim mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
-        Dim device As Single = If(mono AndAlso PrintParameters.PrintDocument.PrintController.IsPreview, 100.0F / 72.0F, 1.0F)
-        Dim drawn As New Font(font.FontFamily, font.Size * If(mono, device * 72.0F / 96.0F, 1.0F), font.Style, font.Unit)
-        Dim measure As Func(Of String, Single) = Function(s) g.MeasureString(s, drawn, PointF.Empty, StringFormat.GenericTypographic).Width / device
+        Dim perPoint As Single = If(mono, 4.0F * 96.0F / 72.0F, 1.0F)
+        Dim drawn As New Font(font.FontFamily, font.Size * If(mono, 4.0F, 1.0F), font.Style, font.Unit)
+        Dim world As Drawing2D.Matrix = g.Transform
+        Dim device As Single = If(PrintParameters.PrintDocument.PrintController.IsPreview, 100.0F / 72.0F, 1.0F)
+        If mono Then g.ScaleTransform(device / perPoint, device / perPoint)
+        Dim measure As Func(Of String, Single) = Function(s) g.MeasureString(s, drawn, PointF.Empty, StringFormat.GenericTypographic).Width / perPoint
         For i As Integer = 0 To shown - 1
             Dim line As String = lines(i)
             Do While line.Length > 1 AndAlso measure(line) > rect.Width
@@ -215,8 +220,9 @@ Partial Public Class C1FlexGrid
             Loop
             Dim w As Single = measure(line)
             Dim x As Single = If(align = StringAlignment.Far, rect.Right - w, If(align = StringAlignment.Center, rect.X + (rect.Width - w) / 2, rect.X))
-            g.DrawString(line, drawn, Brushes.Black, x * device, (y + i * lineHeight) * device)
+            g.DrawString(line, drawn, Brushes.Black, x * perPoint, (y + i * lineHeight) * perPoint)
         Next
+        g.Transform = world
         drawn.Dispose()
         g.PageUnit = unit
     End Sub
