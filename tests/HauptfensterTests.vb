@@ -6,7 +6,7 @@ Imports Tests.RezeptVerwaltungTests
 Public Class HauptfensterTests
 
     Private Shared ReadOnly Drei() As String = {
-        Rezept(Bezeichnung, "Apfelkuchen", Kategorie, "Kuchen", Kennung, "1", Fett, "12", Zucker, "25"),
+        Rezept(Bezeichnung, "Apfelkuchen", Kategorie, "Kuchen", Kennung, "1", Fett, "12", Zucker, "15"),
         Rezept(Bezeichnung, "Kartoffeleintopf", Kategorie, "Eintopf", Kennung, "2"),
         Rezept(Bezeichnung, "Kirschkuchen", Kategorie, "Kuchen", Kennung, "3", Fett, "4", Zucker, "1")}
 
@@ -122,10 +122,13 @@ Public Class HauptfensterTests
                 f.mnuRezeptDelete.PerformClick()
                 Assert.Equal(3, f.List1.Rows.Count - 1)
                 Reply(DialogResult.Yes)
+                Dim kennzahl As Object = f.List1.GetData(f.List1.Row, Kennung)
                 f.mnuDelAlleFelder.PerformClick()
                 Assert.Equal("", f.txtBezeichnung.Text)
                 Assert.Equal("1", f.txtPortionen.Text)
                 Assert.Equal("Kategorie", f.lblKategorie.Text)
+                ' The cleared fields are the recipe's values; its Kennung stays.
+                Assert.Equal({"", "1", "", kennzahl}, {Bezeichnung, Portionen, Fett, Kennung}.Select(Function(c) f.List1.GetData(f.List1.Row, c)))
                 f.Close()
             End Sub)
     End Sub
@@ -205,6 +208,7 @@ Public Class HauptfensterTests
                     p.Item1.PerformClick()
                     Dim seite As String = File.ReadAllText(Path.Combine(Daten, "HTML", "Rezept Apfelkuchen.htm"))
                     Assert.Contains("width=""" & p.Item2 & """", seite)
+                    Assert.Matches("height=""\d+""><p>", seite)
                     Assert.Contains("Mehl", seite)
                     Assert.Contains("Backen.", seite)
                     Using foto As Image = Image.FromFile(Path.Combine(Daten, "HTML", "Fotos", "torte.png"))
@@ -276,7 +280,7 @@ Public Class HauptfensterTests
                 Assert.Contains("\red255\green0\blue0", rtf)
                 Markieren(z, 0, 8)
                 f.tlbAufz.PerformClick()
-                Assert.Equal("• Mehl" & vbLf & "• Zucker", z.Text)
+                Assert.Equal("· Mehl" & vbLf & "· Zucker", z.Text)
                 Dim bild As String = Path.Combine(Path.GetTempPath(), "kuchen.png")
                 Using bmp As New Bitmap(60, 40)
                     bmp.Save(bild, Imaging.ImageFormat.Png)
@@ -323,6 +327,7 @@ Public Class HauptfensterTests
                 Dim danach As String = b.Text
                 f.tlbUndo.PerformClick()
                 Assert.Equal(vorher, b.Text)
+                Assert.True(f.tlbRedo.Enabled)
                 f.tlbRedo.PerformClick()
                 Assert.Equal(danach, b.Text)
                 ' Standard font and background of each text; everything cleared.
@@ -362,6 +367,16 @@ Public Class HauptfensterTests
                 Assert.Equal({"1858 kcal", "265 kcal/100g", "464"}, werte)
                 Assert.Equal("265", f.txtKalorienKcal.Text)
                 Assert.Equal("265", f.List1.GetData(1, Kalorien))
+                ' Without a number in Portionen there is no figure per portion.
+                f.txtPortionen.Text = ""
+                Dim jePortion As Boolean = True
+                ExpectForm(Of frmTabelleKalorien)(Sub(d)
+                                                      jePortion = d.txtKcalJePortion.Visible
+                                                      d.cmdOK.PerformClick()
+                                                  End Sub)
+                Reply(DialogResult.No)
+                f.mnuKalBerechnen.PerformClick()
+                Assert.False(jePortion)
                 f.Close()
             End Sub)
     End Sub

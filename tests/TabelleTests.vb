@@ -120,11 +120,14 @@ Public Class TabelleTests
                 InDerTabelle(f, Sub(t)
                                     Choose(t.cboSortieren, "Kategorie")
                                     Assert.Equal("Gulasch,Apfelkuchen,Kirschkuchen,Linsensuppe", Gezeigt(t))
-                                    Choose(t.cboSortieren, "Land Region")
-                                    Assert.Equal("Apfelkuchen,Linsensuppe,Kirschkuchen,Gulasch", Gezeigt(t))
                                     Choose(t.cboSortieren, "Bezeichnung")
                                     Assert.Equal("Apfelkuchen,Gulasch,Kirschkuchen,Linsensuppe", Gezeigt(t))
+                                    Choose(t.cboSortieren, "Land Region")
+                                    Assert.Equal("Apfelkuchen,Linsensuppe,Kirschkuchen,Gulasch", Gezeigt(t))
+                                    Click(t.grdTabelle, Mitte(t.grdTabelle, 2, Bezeichnung), count:=2)
                                 End Sub)
+                ' The double-click in the sorted table went back to that recipe.
+                Assert.Equal("Linsensuppe", f.txtBezeichnung.Text)
                 f.Close()
             End Sub)
     End Sub

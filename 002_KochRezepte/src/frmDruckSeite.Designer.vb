@@ -24,7 +24,7 @@ Partial Class frmDruckSeite
         Me.Panel1.Controls.Add(Me.btnClose)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(700, 36)
+        Me.Panel1.Size = New System.Drawing.Size(560, 36)
         '
         'btnDrucken
         '
@@ -43,11 +43,11 @@ Partial Class frmDruckSeite
         'frmDruckSeite
         '
         Me.CancelButton = Me.btnClose
-        Me.ClientSize = New System.Drawing.Size(700, 860)
+        Me.ClientSize = New System.Drawing.Size(560, 700)
         Me.Controls.Add(Me.PrintPreviewControl1)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "frmDruckSeite"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Drucken diese Seite"
         Me.Panel1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -325,20 +325,21 @@ Partial Public Class frmKochrezepte
             txtZuckerGramm.Text = CStr(.GetData(akt, Zucker))
             txtKohlehydrate.Text = CStr(.GetData(akt, Kohlehydrate))
             If txtZuckerGramm.Text <> "" Then
-                ' The sugar light uses the same thresholds and image rules as the fat light.
-                If CDbl(Val(txtZuckerGramm.Text)) > 20 Then
+                ' The sugar light uses the same image rules as the fat light: above 12.5 is red,
+                ' below 5 is green, and 5 to 12.5 is yellow.
+                If CDbl(Val(txtZuckerGramm.Text)) > 12.5 Then
                     txtAmpelZ.Text = "rot"
                     picRedZ.Image = picRotSchwarz.Image
                     picGreenZ.Image = picGruen.Image
                     picYellowZ.Image = picGelb.Image
 
-                ElseIf CDbl(Val(txtZuckerGramm.Text)) < 3 Then
+                ElseIf CDbl(Val(txtZuckerGramm.Text)) < 5 Then
                     txtAmpelZ.Text = "grün"
                     picGreenZ.Image = picGruenSchwarz.Image
                     picRedZ.Image = picRot.Image
                     picYellowZ.Image = picGelb.Image
 
-                ElseIf CDbl(Val(txtZuckerGramm.Text)) >= 3 And CDbl(Val(txtZuckerGramm.Text)) <= 20 Then
+                ElseIf CDbl(Val(txtZuckerGramm.Text)) >= 5 And CDbl(Val(txtZuckerGramm.Text)) <= 12.5 Then
                     txtAmpelZ.Text = "gelb"
                     picYellowZ.Image = picGelbSchwarz.Image
                     picRedZ.Image = picRot.Image

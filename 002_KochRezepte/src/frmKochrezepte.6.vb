@@ -292,6 +292,16 @@ Partial Public Class frmKochrezepte
             txtPreiskategorie.Text = "0,00"
             txtPortionen.Text = CStr(1)
 
+            ' Text set here writes nothing by itself: the cleared fields become the recipe's values
+            ' (its Kennung and the captions of the free fields stay).
+            If List1.Rows.Count() > 1 Then
+                For Each feld As Control In {txtBezeichnung, txtLandRegion, txtPortionen, txtZeitAufwand, txtPreiskategorie, txtInternet, txtKalorienKcal,
+                                             txtFettGramm, txtZuckerGramm, txtKohlehydrate, txtEiweiss, txtFrei1, txtFrei2, txtFrei3, txtFrei4, txtFrei5, txtFrei6}
+                    List1.SetData(List1.Row, FeldSpalte(feld), feld.Text)
+                Next
+                List1.SetData(List1.Row, CInt(Einkaufszettel), txtEinkaufszettel.Text)
+            End If
+
             ' If only the header row is left, a new recipe is created so the fields have a record.
             If List1.Rows.Count() < 2 Then NewAddress()
 

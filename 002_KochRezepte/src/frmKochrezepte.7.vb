@@ -224,7 +224,7 @@ Partial Public Class frmKochrezepte
 			sFilename = "Fotos\" & List1.GetData(List1.Row, PfadFoto)
 
 			Try
-				sLines(5) = "<body><img border=""0"" src=""" & sFilename & """ width=""" & BildW & """ height=""" & hoehe & "><p>&nbsp;</p><p>""   """ & "</p>"
+				sLines(5) = "<body><img border=""0"" src=""" & sFilename & """ width=""" & BildW & """ height=""" & hoehe & """><p>&nbsp;</p><p>""   """ & "</p>"
 			Catch err As Exception
 				MessageBox.Show("Fehler beim Kopieren von Datei " & fn & vbCrLf & err.Message, "Fehler beim kopieren", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			End Try

@@ -475,11 +475,11 @@ Partial Public Class frmKochrezepte
         Try
             If txTextZutaten.Focused Then
                 txTextZutaten.Undo()
-                tlbUndo.Enabled = True
+                tlbRedo.Enabled = True
                 SaveZutaten()
             ElseIf txTextZubereitung.Focused Then
                 txTextZubereitung.Undo()
-                tlbUndo.Enabled = True
+                tlbRedo.Enabled = True
                 SaveZubereitung()
             End If
         Catch ex As Exception

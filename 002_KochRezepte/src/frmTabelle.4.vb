@@ -214,10 +214,10 @@ Partial Public Class frmTabelle
     End Sub
 
     Private Sub grdTabelle_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdTabelle.MouseDoubleClick
-        ' The row index is passed on unchanged, so this relies on row n in this grid being the
-        ' same recipe as row n in List1.
-        frmKochrezepte.List1.Row = grdTabelle.Row
-        frmKochrezepte.List1.RowSel = grdTabelle.Row
+        ' The recipe is found in List1 by its Kennung: the table may be sorted otherwise.
+        Dim r As Integer = frmKochrezepte.List1.FindRow(CStr(grdTabelle.GetData(grdTabelle.Row, Kennung)), 1, Kennung, True, True, False)
+        frmKochrezepte.List1.Row = r
+        frmKochrezepte.List1.RowSel = r
         Me.Close()
 
     End Sub

@@ -39,12 +39,12 @@ Public Class frmTabelleKalorien
             .ExtendLastCol = True
         End With
 
-        ' The portion count is compared numerically through implicit conversion, so the main
-        ' form's text must hold a number.
-        If frmKochrezepte.txtPortionen.Text > 1 Then
+        ' The portion count is read as a number with Val: an empty or wordy text gives no
+        ' per-portion figure.
+        If Val(frmKochrezepte.txtPortionen.Text) > 1 Then
             txtKcalJePortion.Visible = True
             lblKcalJePortion.Visible = True
-            xPo = frmKochrezepte.txtPortionen.Text
+            xPo = Val(frmKochrezepte.txtPortionen.Text)
         Else
             txtKcalJePortion.Visible = False
             lblKcalJePortion.Visible = False

@@ -159,15 +159,15 @@ Public Class TextControl
         SelectedText = String.Join(ControlChars.Lf, lines)
     End Sub
 
-    ''' <summary>Bullets: each selected line begins with "• ", or loses it when all have one.</summary>
+    ''' <summary>Bullets: each selected line begins with "· ", or loses it when all have one.</summary>
     Public Sub ToggleBullets()
         Dim first As Integer = LineOf(SelectionStart), last As Integer = LineOf(SelectionStart + SelectionLength)
         Dim lines As New List(Of String)
         For i As Integer = first To last
             lines.Add(LineText(i))
         Next
-        Dim all As Boolean = lines.TrueForAll(Function(l) l.StartsWith("• "))
-        ReplaceLines(first, last, lines.Select(Function(l) If(all, l.Substring(2), "• " & l)).ToArray())
+        Dim all As Boolean = lines.TrueForAll(Function(l) l.StartsWith("· "))
+        ReplaceLines(first, last, lines.Select(Function(l) If(all, l.Substring(2), "· " & l)).ToArray())
     End Sub
 
     ''' <summary>A picture, which the stand-in cannot show: its file name in brackets at the cursor.</summary>
