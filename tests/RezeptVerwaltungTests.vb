@@ -296,6 +296,14 @@ Public Class RezeptVerwaltungTests
                 Dim f As frmKochrezepte = MitRezept()
                 Dim tag As String = Sichern(f.mnuSicherung)
                 Assert.Contains("Apfelkuchen", File.ReadAllText(Path.Combine(tag, "Daten", "Test.dat"), Text.Encoding.Unicode))
+                ' The program's own folder is no target: it would be copied into itself.
+                Dim vorher As String() = Directory.GetDirectories(Basis)
+                PickFolder(Basis)
+                Reply(DialogResult.OK)
+                Reply(DialogResult.OK)
+                f.mnuSicherung.PerformClick()
+                Assert.Contains(Messages, Function(m) m.StartsWith("Quellpfad und Zielpfad sind identisch!"))
+                Assert.Equal(vorher, Directory.GetDirectories(Basis))
                 f.Close()
             End Sub)
     End Sub

@@ -221,9 +221,12 @@ Partial Public Class frmKochrezepte
         MessageBox.Show("Ihre Auswahl: " & folder.SelectedPath)
         pSicherung = folder.SelectedPath
         folder.Dispose()
+        ' The chosen folder is compared with the data folder before the weekday is appended,
+        ' as the same folder whatever its separators.
+        Dim gleich As Boolean = Path.GetFullPath(pSicherung.Replace("\", "/")).TrimEnd("/"c, "\"c) = Path.GetFullPath(PfadDaten.Replace("\", "/")).TrimEnd("/"c, "\"c)
         If Not pSicherung.EndsWith("\") Then pSicherung &= "\"
         pSicherung = pSicherung & WC & "\"
-        If PfadDaten = pSicherung Then
+        If gleich Then
             MessageBox.Show("Quellpfad und Zielpfad sind identisch!" & vbNewLine & _
                         "Der Ordner kann nicht auf sich selbst kopiert werden.", "Rezept-Verwaltung sichern.", _
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
