@@ -180,6 +180,13 @@ Public Class EinkaufszettelTests
                 Keys("{ctrl+a}milch")
                 f.cmdFind.PerformClick()
                 Assert.Equal(2, f.TabLebensmittel.Row)
+                ' A hit in the last row leaves the cells editable.
+                f.txtFind.Focus()
+                Keys("{ctrl+a}salz")
+                f.cmdFind.PerformClick()
+                Assert.Equal(4, f.TabLebensmittel.Row)
+                Eintragen(f.TabLebensmittel, 2, 3, "Quark")
+                Assert.Equal("Quark", f.TabLebensmittel.GetData(2, 3))
                 Weg(f)
             End Sub)
     End Sub
@@ -279,6 +286,18 @@ Public Class EinkaufszettelTests
                 Choose(f.cboFav.ComboBox, "Woche")
                 Assert.Equal({True, False, True}, Enumerable.Range(1, 3).Select(Function(r) CBool(g.GetData(r, 8))).ToArray())
                 Assert.False(g.Rows(2).Visible)
+                Weg(f)
+                ' A set holds 30 articles: more are not saved, and the user is told.
+                Frisch(Enumerable.Range(2, 32).Select(Function(i) Zeile("1", "Stck", "A" & i, "Markt", "1", False, True, i)).ToArray())
+                f = Starten()
+                ExpectForm(Of frmSaveFavorit)(Sub(d)
+                                                  d.txtName.Text = "Viele"
+                                                  d.btnOK.PerformClick()
+                                              End Sub)
+                Reply(DialogResult.OK)
+                f.tlbSaveFav.PerformClick()
+                Assert.Contains(Messages, Function(m) m.Contains("nur die ersten 30"))
+                Assert.EndsWith("""31""", File.ReadAllText(Path.Combine(Daten, "Favoriten.dat")).TrimEnd())
                 Weg(f)
             End Sub)
     End Sub
@@ -386,6 +405,7 @@ Public Class EinkaufszettelTests
                 Reply(DialogResult.Yes)
                 Reply(DialogResult.OK)
                 ohneFenster.mnuWiederherstellen.PerformClick()
+                ohneFenster.Dispose()
                 Assert.Contains(Messages, Function(m) m.Contains("wiederhergestellt"))
                 f = Starten()
                 Assert.Equal("Brot,Äpfel", Artikel(f.TabLebensmittel))

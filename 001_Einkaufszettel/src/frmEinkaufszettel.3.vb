@@ -135,10 +135,15 @@ Partial Public Class frmEinkaufszettel
                     TabLebensmittel.SetData(RowNewRow, 8, False)
                     ' Column 9 stores the row count at creation, and the manual sort orders by it.
                     ' Example: a header and 3 rows give Rows.Count 5 after the add, so the new row
-                    ' 4 gets 5, the highest value, and sorts last.
-                    TabLebensmittel.SetData(RowNewRow, 9, TabLebensmittel.Rows.Count)
+                    ' 4 gets 5. After a deletion an older row may hold that number already, so the
+                    ' new row gets one more than the highest and still sorts last.
+                    Dim Nr As Integer = TabLebensmittel.Rows.Count
+                    For i As Integer = 1 To RowNewRow - 1
+                        Nr = Math.Max(Nr, CInt(Val(CStr(TabLebensmittel.GetData(i, 9)))) + 1)
+                    Next
+                    TabLebensmittel.SetData(RowNewRow, 9, Nr)
                 End If
-                If TabLebensmittel.Rows.Count > 2 Then      'ist mehr als 2 zeilen vorhanden
+                If TabLebensmittel.Rows.Count > 1 Then      'ist mehr als 1 Zeile vorhanden
                     TabLebensmittel.Row = TabLebensmittel.Rows.Count - 1   'Zeile setzen
                 End If
                 .Col = 1
@@ -469,13 +474,20 @@ Partial Public Class frmEinkaufszettel
         End With
 
         ' An existing file of the same name is deleted first, so a second export on the same day
-        ' replaces it. If the file is locked, Kill throws and nothing here catches it.
-        If My.Computer.FileSystem.FileExists(Datum) Then
-            Kill(Datum)
-        End If
+        ' replaces it. If the file is locked, the error is shown and nothing is exported.
+        Try
+            If My.Computer.FileSystem.FileExists(Datum) Then
+                Kill(Datum)
+            End If
 
-        ' IncludeFixedCells writes the header row as well.
-        TabLebensmittel.SaveExcel(Datum, Tabelle, FileFlags.IncludeFixedCells)
+            ' IncludeFixedCells writes the header row as well.
+            TabLebensmittel.SaveExcel(Datum, Tabelle, FileFlags.IncludeFixedCells)
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim Schreiben der Datei " & Datum & vbNewLine & ex.Message, "Einkaufszettel exportieren", _
+                            MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            OptionFarbe()
+            Exit Sub
+        End Try
 
         MessageBox.Show("Einkaufszettel wurde unter  " & Datum & " gespeichert.",
                     "Einkaufszettel exportieren",

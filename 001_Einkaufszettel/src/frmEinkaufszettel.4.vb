@@ -70,9 +70,10 @@ Partial Public Class frmEinkaufszettel
                 ' The next search starts one row past the hit. For example, a match in row 5
                 ' makes "Weitersuchen" begin at row 6.
                 LastRow = r + 1
-                ' When the hit is the last row, this returns before wSuch, the button text and
-                ' NoRowColChange are updated.
+                ' When the hit is the last row, this returns before wSuch and the button text
+                ' are updated; NoRowColChange is reset first.
                 If LastRow >= .Rows.Count Then
+                    NoRowColChange = False
                     Exit Sub
                 End If
                 wSuch = True
@@ -645,11 +646,16 @@ Partial Public Class frmEinkaufszettel
             ekzFarbe = 1
 
             FileClose(fnr)
+            ' When the file cannot be written either, the colour stays at 1 for this run.
+            Try
+                FileOpen(fnr, s, OpenMode.Output)
+                WriteLine(fnr, ekzFarbe)
 
-            FileOpen(fnr, s, OpenMode.Output)
-            WriteLine(fnr, ekzFarbe)
-
-            FileClose(fnr)
+                FileClose(fnr)
+            Catch
+                FileClose(fnr)
+                MessageBox.Show("Fehler beim Schreiben der Datei OptionenEkz.dat")
+            End Try
         End Try
 
     End Sub

@@ -145,7 +145,8 @@ Partial Public Class frmEinkaufszettel
         Dim x As Integer
         Dim anz As Integer = 0
         ' Slots 0 to 31 start as "0". Only slots 1 to 30 are written, so unticked slots are stored
-        ' as "0" and a record holds at most 30 favourites.
+        ' as "0" and a record holds at most 30 favourites; more are counted, not stored, and the
+        ' user is told.
         Dim zeile(31) As String
         Dim file As String
         For i = 0 To 31
@@ -160,9 +161,11 @@ Partial Public Class frmEinkaufszettel
             If TabLebensmittel.GetData(i, 8) = True Then
                 anz = anz + 1
                 'Benamsung in zeile(anz) abspeichern
-                zeile(anz) = TabLebensmittel.GetData(i, 9)
+                If anz <= 30 Then zeile(anz) = TabLebensmittel.GetData(i, 9)
             End If
         Next
+        If anz > 30 Then MessageBox.Show("Es werden nur die ersten 30 Favoriten gespeichert.", "Favoriten speichern", _
+                                         MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' One file number is kept in the shared field fnr and reused by all three favourite
         ' routines.
         fnr = FreeFile()
@@ -419,6 +422,8 @@ Partial Public Class frmEinkaufszettel
             Catch ex As Exception
                 MessageBox.Show("Fehler beim Kopieren des Ordners" & PfadUser & vbNewLine & _
                                 ex.Message, "Fehler beim kopieren", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             Me.Cursor = Cursors.Default
 
@@ -470,6 +475,7 @@ Partial Public Class frmEinkaufszettel
             Catch ex As Exception
                 MessageBox.Show("Fehler beim Kopieren des Ordners" & PfadUser & vbNewLine & _
                                 ex.Message, "Fehler beim kopieren", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
             End Try
             MessageBox.Show("Sicherungskopie wurde unter  [" & PfadUser & "]  wiederhergestellt!" & vbNewLine & _
                             "Das Programm wird jetzt beendet.", "Rezept-Verwaltung wiederherstellen.", _
