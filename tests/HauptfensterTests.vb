@@ -105,7 +105,15 @@ Public Class HauptfensterTests
     <Fact>
     Public Sub Loeschen_Duplizieren_UndAlleFelderLeeren()
         Run(Sub()
-                Dim f As frmKochrezepte = MitDrei()
+                Frisch()
+                Datenbank("Test.dat", Rezept(Bezeichnung, "Apfelkuchen", Kategorie, "Kuchen", Kennung, "1", PfadFoto, "apfel.png"), Drei(1), Drei(2))
+                Dim foto As String = Path.Combine(Daten, "Fotos", "apfel.png")
+                Directory.CreateDirectory(Path.GetDirectoryName(foto))
+                Using b As New Bitmap(30, 20)
+                    b.Save(foto, Imaging.ImageFormat.Png)
+                End Using
+                Oeffne("Test.dat")
+                Dim f As frmKochrezepte = Starten()
                 Tippen(f.txTextZutaten, "Mehl")
                 f.txtFind.Focus()
                 Pump()
@@ -118,9 +126,16 @@ Public Class HauptfensterTests
                 Reply(DialogResult.OK)
                 f.tlbDelete.PerformClick()
                 Assert.Equal("Apfelkuchen,Kartoffeleintopf,Kirschkuchen", Liste(f))
+                Assert.True(File.Exists(foto))
                 Reply(DialogResult.Cancel)
                 f.mnuRezeptDelete.PerformClick()
                 Assert.Equal(3, f.List1.Rows.Count - 1)
+                ' The photo goes with the last recipe that shows it.
+                Click(f.List1, New Point(40, f.List1.Rows(0).HeightDisplay + 5))
+                Reply(DialogResult.OK)
+                f.tlbDelete.PerformClick()
+                Assert.Equal("Kartoffeleintopf,Kirschkuchen", Liste(f))
+                Assert.False(File.Exists(foto))
                 Reply(DialogResult.Yes)
                 Dim kennzahl As Object = f.List1.GetData(f.List1.Row, Kennung)
                 f.mnuDelAlleFelder.PerformClick()
@@ -388,14 +403,15 @@ Public Class HauptfensterTests
                 Dim link As String = ""
                 ExpectForm(Of frmExtras)(Sub(d)
                                              d.TextBox1.Text = "koch@example.org"
+                                             d.txtBetreff.Text = "Kuchen & Co"
                                              ' Opening the link is the mail client's part, which this machine lacks.
                                              Assert.Throws(Of ComponentModel.Win32Exception)(Sub() d.Button8.PerformClick())
                                              link = d.TextBox3.Text
                                              d.btnClose.PerformClick()
                                          End Sub)
                 f.mnuEmailSenden.PerformClick()
-                Assert.StartsWith("mailto: koch@example.org?subject=Rezept Apfelkuchen&body=Rezept Apfelkuchen%0a", link)
-                Assert.Contains("Zutaten: %0aMehl%0a", link)
+                Assert.StartsWith("mailto: koch@example.org?subject=Kuchen%20%26%20Co&body=Rezept%20Apfelkuchen%0a", link)
+                Assert.Contains("Zutaten%3A%20%0aMehl%0a", link)
                 ExpectForm(Of frmExtras)(Sub(d)
                                              d.txtLink_1.Text = "http://rezepte.example"
                                              d.lblText_1.Text = "Rezeptseite"

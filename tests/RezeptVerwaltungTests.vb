@@ -208,7 +208,8 @@ Public Class RezeptVerwaltungTests
     <Fact>
     Public Sub Textverarbeitung_ZutatenZurueck_Kalorientabelle_LeeresDokument()
         Run(Sub()
-                Dim f As frmKochrezepte = MitRezept(Zutaten, "Mehl")
+                ' The title holds a character that no file name may hold.
+                Dim f As frmKochrezepte = MitRezept(Zutaten, "Mehl", Bezeichnung, "Pizza 1/2")
                 ExpectForm(Of frmTextverarbeitung)(Sub(d)
                                                        Assert.Equal("Mehl", d.txText.Text)
                                                        d.txText.Text = "Mehl" & vbLf & "Zucker"

@@ -95,14 +95,14 @@ Public Class frmExtras
         '------------------------------------------------
 
         Dim body As String = ""
-        ' Each line ends with %0a, the encoded line feed; lines "A" and "B" give "A%0aB%0a",
-        ' including one after the last line.
+        ' Each line is URL-encoded and ends with %0a, the encoded line feed; lines "A" and "B"
+        ' give "A%0aB%0a", including one after the last line.
         For i As Integer = 0 To ListBox.Items.Count - 1
-            body = body & ListBox.Items(i) & "%0a"
+            body = body & Uri.EscapeDataString(ListBox.Items(i)) & "%0a"
         Next
 
         Dim to_ As String = TextBox1.Text
-        Dim subject As String = txtBetreff.Text
+        Dim subject As String = Uri.EscapeDataString(txtBetreff.Text)
 
         ' With address x and subject S this gives "x?subject=S&body=A%0aB%0a".
         Dim result As String = to_ & "?subject=" & subject & "&body=" & body
@@ -410,6 +410,7 @@ ByVal e As System.EventArgs) Handles btnClose.Click
         txtBetreff.Text = ""
         TextBox3.Text = ""
         TextBox.Text = ""
+        ListBox.Items.Clear()
 
         ' Must follow the clearing of TextBox1, whose TextChanged handler re-enables the button.
         Button8.Enabled = False

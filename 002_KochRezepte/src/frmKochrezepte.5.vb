@@ -400,13 +400,13 @@ Partial Public Class frmKochrezepte
 
             ' The RTF file is found only while both the name and the Kennung still match the text
             ' used when it was saved. Otherwise the plain text from the grid column is shown.
-            strPath = PfadDocs & txtBezeichnung.Text & "-Zutaten-" & txtKennung.Text & ".rtf"
+            strPath = PfadDocs & DateiTitel() & "-Zutaten-" & txtKennung.Text & ".rtf"
             If My.Computer.FileSystem.FileExists(strPath) Then
                 txTextZutaten.Load(strPath, TXTextControl.StreamType.RichTextFormat)
             Else
                 txTextZutaten.Text = CStr(.GetData(akt, Zutaten))
             End If
-            strPath = PfadDocs & txtBezeichnung.Text & "-Zubereitung-" & txtKennung.Text & ".rtf"
+            strPath = PfadDocs & DateiTitel() & "-Zubereitung-" & txtKennung.Text & ".rtf"
             If My.Computer.FileSystem.FileExists(strPath) Then
                 txTextZubereitung.Load(strPath, TXTextControl.StreamType.RichTextFormat)
             Else
@@ -429,9 +429,8 @@ Partial Public Class frmKochrezepte
             pfoto = CStr(List1.GetData(akt, PfadFoto))
             If Not PfadFotos.EndsWith("\") Then PfadFotos &= "\"
             If My.Computer.FileSystem.FileExists(PfadFotos & pfoto) Then
-                ' Image.FromFile keeps the photo file locked for as long as the image is
-                ' displayed.
-                If pfoto <> "" Then Image1.Image = Image.FromFile((PfadFotos & pfoto).Replace("\"c, IO.Path.DirectorySeparatorChar))
+                ' LadeBild reads a copy, so the photo file is not kept locked while it is shown.
+                If pfoto <> "" Then Image1.Image = LadeBild((PfadFotos & pfoto).Replace("\"c, IO.Path.DirectorySeparatorChar))
                 FotoResize()
             End If
         Else

@@ -56,7 +56,7 @@ Partial Public Class frmKochrezepte
         ' and the drop effect is reset.
         Dim file As String = files(0)
         Try
-            Image1.Image = Bitmap.FromFile(file)
+            Image1.Image = LadeBild(file)
             NewFoto = file
             PfadNewFoto = Path.GetDirectoryName(file)
             FotosAnpassen()
@@ -116,7 +116,8 @@ Partial Public Class frmKochrezepte
                     If pfoto <> "" Then pfoto = PfadFotos & pfoto
 
                     If File.Exists(pfoto) Then
-                        Picture1.Image = Bitmap.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar))
+                        If Picture1.Image IsNot Nothing Then Picture1.Image.Dispose()
+                        Picture1.Image = LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar))
 
                         If Picture1.Image IsNot Nothing Then
                             'Seitenverhältnis
@@ -143,7 +144,7 @@ Partial Public Class frmKochrezepte
                                 End If
                             End If
 
-                            .SetCellImage(r, 1, Bitmap.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
+                            .SetCellImage(r, 1, LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                             .Rows(r).HeightDisplay = CInt(ZeilenHoehe)
 
                             ' The photo column only ever widens, so it ends as wide as the widest
@@ -165,8 +166,8 @@ Partial Public Class frmKochrezepte
     Private Sub NeueNachricht(sRecipient As String, Optional sSubject As String = "", Optional sBody As String = "")
         Dim sAllParam As String = ""
 
-        If sSubject.Length > 0 Then AddMailParam(sAllParam, "subject=" & sSubject)
-        If sBody.Length > 0 Then AddMailParam(sAllParam, "body=" & sBody.Replace(vbLf, "%0d").Replace(vbCr, "%0a"))
+        If sSubject.Length > 0 Then AddMailParam(sAllParam, "subject=" & Uri.EscapeDataString(sSubject))
+        If sBody.Length > 0 Then AddMailParam(sAllParam, "body=" & Uri.EscapeDataString(sBody))
 
         System.Diagnostics.Process.Start("mailto: " & sRecipient & sAllParam)
     End Sub
@@ -534,10 +535,10 @@ Partial Public Class frmKochrezepte
 
         'löschen der Photos
         If foto <> "" Then
-            ' The photo file is deleted only after the record is removed, and only if the file
-            ' exists.
-            If File.Exists(foto) Then
-                Kill(foto)
+            ' The photo file in the Fotos folder is deleted only after the record is removed, only
+            ' if the file exists, and not while a copy of the recipe still shows it.
+            If File.Exists(PfadFotos & foto) AndAlso List1.FindRow(foto, 1, PfadFoto, False, True, False) < 0 Then
+                Kill(PfadFotos & foto)
             End If
         End If
 

@@ -20,10 +20,10 @@ Partial Public Class frmKochrezepte
 		'Zutaten
 		If txTextZutaten.Text <> "" Then
 			'SaveDocument for backup puropse
-			sFilename = PfadDocs & txtBezeichnung.Text & "-Zutaten-" & txtKennung.Text & ".rtf"
+			sFilename = PfadDocs & DateiTitel() & "-Zutaten-" & txtKennung.Text & ".rtf"
 			' Files follow the pattern Bezeichnung-Zutaten-Kennung.rtf. The copy keeps the title
 			' and only swaps the key, and an existing target is overwritten.
-			sNewfilename = PfadDocs & txtBezeichnung.Text & "-Zutaten-" & nKenn & ".rtf"
+			sNewfilename = PfadDocs & DateiTitel() & "-Zutaten-" & nKenn & ".rtf"
 			Try
 				IO.File.Copy(sFilename, sNewfilename, True)
 			Catch err As Exception
@@ -32,8 +32,8 @@ Partial Public Class frmKochrezepte
 		End If
 		If txTextZubereitung.Text <> "" Then
 			'SaveDocument for backup puropse
-			sFilename = PfadDocs & txtBezeichnung.Text & "-Zubereitung-" & txtKennung.Text & ".rtf"
-			sNewfilename = PfadDocs & txtBezeichnung.Text & "-Zubereitung-" & nKenn & ".rtf"
+			sFilename = PfadDocs & DateiTitel() & "-Zubereitung-" & txtKennung.Text & ".rtf"
+			sNewfilename = PfadDocs & DateiTitel() & "-Zubereitung-" & nKenn & ".rtf"
 			Try
 				IO.File.Copy(sFilename, sNewfilename, True)
 			Catch err As Exception
@@ -85,6 +85,7 @@ Partial Public Class frmKochrezepte
 		ErsteSeite = New frmDruckSeite()
 		ErsteSeite.ShowDialog()
 		ErsteSeite.Close()
+		ErsteSeite.Dispose()
 
 	End Sub
 
@@ -153,8 +154,14 @@ Partial Public Class frmKochrezepte
 			Filename = dlg.FileName
 
 			If My.Computer.FileSystem.FileExists(Filename) Then
-				' The file is deleted first so SaveGrid always writes a new file.
-				Kill(Filename)
+				' The file is deleted first so SaveGrid always writes a new file. A file that is
+				' still open elsewhere is reported, and nothing is exported.
+				Try
+					Kill(Filename)
+				Catch ex As Exception
+					MessageBox.Show(ex.Message, "Export Rezept-Verwaltung", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+					Exit Sub
+				End Try
 			End If
 			' The alternate row tint is set to white so the Excel file carries no coloured rows.
 			' It is restored from the label colours after saving.

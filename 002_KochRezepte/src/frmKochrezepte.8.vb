@@ -12,7 +12,7 @@ Partial Public Class frmKochrezepte
     Private Sub mnuZutatenToTxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZutatenToTxt.Click
         ZutatenToTxt = True
         Dim fName As String = ""
-        fName = PfadDocs & txtBezeichnung.Text & "-Zutaten-" & txtKennung.Text & ".rtf"
+        fName = PfadDocs & DateiTitel() & "-Zutaten-" & txtKennung.Text & ".rtf"
         ' The file has to be written before the dialog opens, so the editor starts from the
         ' current text.
         Me.txTextZutaten.Save(fName, TXTextControl.StreamType.RichTextFormat)
@@ -41,7 +41,7 @@ Partial Public Class frmKochrezepte
         ZubereitungToTxt = True
         Dim StrSQL As String = "Zubereitung" & Me.txtKennung.Text
         Dim fName As String = ""
-        fName = PfadDocs & txtBezeichnung.Text & "-Zubereitung-" & txtKennung.Text & ".rtf"
+        fName = PfadDocs & DateiTitel() & "-Zubereitung-" & txtKennung.Text & ".rtf"
         Me.txTextZubereitung.Save(fName, TXTextControl.StreamType.RichTextFormat)
         PfadToTxt = fName
         oForm = New frmTextverarbeitung()

@@ -173,12 +173,24 @@ Partial Public Class frmKochrezepte
         FelderLaden()
     End Sub
 
+    ''' <summary>
+    ''' The recipe's title as part of its RTF file names: the characters that no file name may hold
+    ''' become "_", so "Pizza 1/2" gives "Pizza 1_2" and the file stays in PfadDocs.
+    ''' </summary>
+    Private Function DateiTitel() As String
+        Dim s As String = txtBezeichnung.Text
+        For Each c As Char In "\/:*?""<>|"
+            s = s.Replace(c, "_"c)
+        Next
+        Return s
+    End Function
+
     Private Sub SaveZutaten()
-        txTextZutaten.Save(PfadDocs & txtBezeichnung.Text & "-Zutaten-" & txtKennung.Text & ".rtf", TXTextControl.StreamType.RichTextFormat)
+        txTextZutaten.Save(PfadDocs & DateiTitel() & "-Zutaten-" & txtKennung.Text & ".rtf", TXTextControl.StreamType.RichTextFormat)
     End Sub
 
     Private Sub SaveZubereitung()
-        txTextZubereitung.Save(PfadDocs & txtBezeichnung.Text & "-Zubereitung-" & txtKennung.Text & ".rtf", TXTextControl.StreamType.RichTextFormat)
+        txTextZubereitung.Save(PfadDocs & DateiTitel() & "-Zubereitung-" & txtKennung.Text & ".rtf", TXTextControl.StreamType.RichTextFormat)
     End Sub
 
     ''' <summary>Druckt das aktuelle Rezept: Titel, Foto, Zutaten und Zubereitung.</summary>
@@ -239,6 +251,8 @@ Partial Public Class frmKochrezepte
         Catch ex As Exception
             MessageBox.Show("Fehler beim Kopieren des Ordners" & PfadDaten & vbNewLine & _
                             ex.Message, "Fehler beim kopieren", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         Me.Cursor = Cursors.Default
         MessageBox.Show("Sicherung wurde unter  [" & pSicherung & "]  erstellt!", "Rezept-Verwaltung sichern.", _

@@ -49,6 +49,7 @@ Partial Public Class frmKochrezepte
                 CopyFolder(pSicherung, PfadDaten, True, True)
             Catch err
                 MessageBox.Show("Fehler beim Kopieren des Ordners" & PfadDaten & vbNewLine & err.Message, "Fehler beim kopieren", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
             End Try
             MessageBox.Show("Sicherungskopie wurde unter  [" & PfadDaten & "]  wiederhergestellt!" & vbNewLine & "Das Programm wird jetzt beendet.", "Rezept-Verwaltung wiederherstellen.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' End stops the process at once. FormClosing and FormClosed are not raised.
@@ -154,16 +155,16 @@ Partial Public Class frmKochrezepte
         List1.SaveGrid(datBank, FileFormatEnum.TextTab, FileFlags.AsDisplayed, System.Text.Encoding.Unicode)
 
         ' An RTF file is written only for a non-empty text, so emptying a text leaves its earlier
-        ' file on disk. Names are built as PfadDocs & Bezeichnung & "-Zutaten-" & Kennung &
+        ' file on disk. Names are built as PfadDocs & DateiTitel() & "-Zutaten-" & Kennung &
         ' ".rtf", for example "Suppe-Zutaten-17.rtf". Changing the name writes a new file beside
         ' the old one.
         pfad = ""
         If txTextZutaten.Text <> "" Then
-            pfad = PfadDocs & txtBezeichnung.Text & "-Zutaten-" & txtKennung.Text & ".rtf"
+            pfad = PfadDocs & DateiTitel() & "-Zutaten-" & txtKennung.Text & ".rtf"
             txTextZutaten.Save(pfad, TXTextControl.StreamType.RichTextFormat)
         End If
         If txTextZubereitung.Text <> "" Then
-            pfad = PfadDocs & txtBezeichnung.Text & "-Zubereitung-" & txtKennung.Text & ".rtf"
+            pfad = PfadDocs & DateiTitel() & "-Zubereitung-" & txtKennung.Text & ".rtf"
             txTextZubereitung.Save(pfad, TXTextControl.StreamType.RichTextFormat)
         End If
     End Sub

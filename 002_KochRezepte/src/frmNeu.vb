@@ -394,18 +394,18 @@ Friend Class frmNeu
     '-----------------------------------------------------------------------------------
     Private Sub DelKategorie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles delKategorie.Click
         If cboKategorie.SelectedIndex = -1 Then Exit Sub
-        cboKategorie.Text = ""
         cboKategorie.Items.RemoveAt(cboKategorie.SelectedIndex)
+        cboKategorie.Text = ""
     End Sub
     Private Sub DelBezeichnung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles delBezeichnung.Click
         If cboBezeichnung.SelectedIndex = -1 Then Exit Sub
-        cboBezeichnung.Text = ""
         cboBezeichnung.Items.RemoveAt(cboBezeichnung.SelectedIndex)
+        cboBezeichnung.Text = ""
     End Sub
     Private Sub DelStrasse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DelStrasse.Click
         If cboLandRegion.SelectedIndex = -1 Then Exit Sub
-        cboLandRegion.Text = ""
         cboLandRegion.Items.RemoveAt(cboLandRegion.SelectedIndex)
+        cboLandRegion.Text = ""
     End Sub
     '------------------------------------------------------------------------------
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRezept.Click

@@ -234,7 +234,8 @@ Partial Public Class frmTabelle
                     ' or new height.
                     If Not pfoto = "" Then pfoto = PfadFotos & pfoto
                     If File.Exists(pfoto) Then
-                        Picture1.Image = Image.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar))
+                        If Picture1.Image IsNot Nothing Then Picture1.Image.Dispose()
+                        Picture1.Image = LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar))
                         If Not Picture1.Image Is Nothing Then
                             ' The longer side follows the aspect ratio and the shorter side gets
                             ' the fixed size. For example, an 800x600 photo has a ratio of 1.333.
@@ -262,7 +263,7 @@ Partial Public Class frmTabelle
                             End If
                             ' The grid gets its own image loaded from the file. Picture1 only
                             ' serves to measure the aspect ratio.
-                            grdTabelle.SetCellImage(i, 1, Image.FromFile(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
+                            grdTabelle.SetCellImage(i, 1, LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                             .Rows(i).HeightDisplay = CInt(newHeight)
                             ' The photo column only grows inside this loop. It ends up as wide as
                             ' the widest scaled photo, and never narrower than the 45 set above.
@@ -355,6 +356,8 @@ Partial Public Class frmTabelle
         picMinus.Visible = False
         tlbMitFotos.Enabled = True
         tlbOhneFotos.Enabled = False
+        mnuFotosAusblenden.Enabled = False
+        mnuFotosTab.Enabled = True
         mnuAlleSpalten.Enabled = True
         picPlus.Visible = False
         picMinus.Visible = False

@@ -263,7 +263,7 @@ Partial Public Class frmTabelle
                     .Rows(c).Visible = True
                 Next
                 cboKategorie.Text = "Filter Kategorie"
-                actColor = grdTabelle.Styles.Alternate.BackColor
+                mnuTabShowAlle_Click(Nothing, Nothing)
             Else
                 ' Filter is True only while the input dialog is open.
                 Filter = True
@@ -304,9 +304,9 @@ Partial Public Class frmTabelle
                     MessageBox.Show("Keine Daten mit dem Kriterium [" & vbCrLf & FilterName & "] gefunden.", "Filtern", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     ' The current alternate colour is kept in actColor before it is overwritten
-                    ' with white, so it can be restored later. "Show all" is enabled only once a
-                    ' filter has actually hidden rows.
-                    actColor = grdTabelle.Styles.Alternate.BackColor
+                    ' with white, so it can be restored later; a second filter keeps the first
+                    ' one's colour. "Show all" is enabled only once a filter has actually hidden rows.
+                    If Not mnuTabShowAlle.Enabled Then actColor = grdTabelle.Styles.Alternate.BackColor
                     .Styles.Alternate.BackColor = Color.White
                     mnuTabShowAlle.Enabled = True
                 End If

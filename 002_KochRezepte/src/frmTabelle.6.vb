@@ -83,7 +83,7 @@ Partial Public Class frmTabelle
             gefunden = gefunden Or grdTabelle.Rows(r).Visible
         Next
         If gefunden Then
-            actColor = grdTabelle.Styles.Alternate.BackColor
+            If Not mnuTabShowAlle.Enabled Then actColor = grdTabelle.Styles.Alternate.BackColor
             grdTabelle.Styles.Alternate.BackColor = Color.White
             mnuTabShowAlle.Enabled = True
         Else
@@ -137,7 +137,12 @@ Partial Public Class frmTabelle
                                               .FileName = "Rezept-Verwaltung Tabelle Excel-" & Now.Day & Now.Month & Now.Year,
                                               .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments}
             If dlg.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
-            If My.Computer.FileSystem.FileExists(dlg.FileName) Then Kill(dlg.FileName)
+            Try
+                If My.Computer.FileSystem.FileExists(dlg.FileName) Then Kill(dlg.FileName)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Export Rezept-Verwaltung", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End Try
             grdTabelle.SaveGrid(dlg.FileName, FileFormatEnum.Excel, FileFlags.IncludeFixedCells Or FileFlags.OpenXml)
             MessageBox.Show("Rezepte wurden exportiert nach:" & vbNewLine & dlg.FileName, "Export Rezept-Verwaltung", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Process.Start("explorer", "/e,/select," & dlg.FileName)
