@@ -169,7 +169,7 @@ Partial Public Class frmEinkaufszettel
             ' Tab-separated Unicode must match SaveGridEkz, or the list reads back garbled.
             TabLebensmittel.LoadGrid(pfLebensm, FileFormatEnum.TextTab, FileFlags.None, System.Text.Encoding.Unicode)
             SummeAlle()
-            SumCheckBoxFavotiten()
+            SumCheckBoxFavoriten()
             SumCheckBoxAuswahl()
             TabLebensmittel.AutoSearch = AutoSearchEnum.None
         End If
@@ -308,7 +308,7 @@ Partial Public Class frmEinkaufszettel
                         summ = CType(Menge * Preis, Decimal)
                         .SetData(r, 6, summ)                          'Summe pro Reihe
                         SummeAlle()
-                        SumCheckBoxFavotiten()
+                        SumCheckBoxFavoriten()
                         SumCheckBoxAuswahl()
                     Case Is = 2
                         Dim txt2 As String = .GetData(r, c)
@@ -321,7 +321,7 @@ Partial Public Class frmEinkaufszettel
                         summ = CType(Menge * Preis, Decimal)
                         .SetData(r, 6, summ)                          'Summe pro Reihe
                         SummeAlle()
-                        SumCheckBoxFavotiten()
+                        SumCheckBoxFavoriten()
                         SumCheckBoxAuswahl()
                     Case Is = 4
 
@@ -334,7 +334,7 @@ Partial Public Class frmEinkaufszettel
                     Case Is = 7
                         SumCheckBoxAuswahl()
                     Case Is = 8
-                        SumCheckBoxFavotiten()
+                        SumCheckBoxFavoriten()
                 End Select
 
                 ' The list is saved after every edit only while edEkz is set.

@@ -18,9 +18,9 @@ Partial Public Class frmEinkaufszettel
         If NoRowColChange Then Exit Sub                    'falls ein Eintrag über Code erfolgt kein Fokuswechsel
         Dim CellRow As Integer = -1
         Dim CellCol As Integer = -1
-        Dim ArtikelTxt As String                           'String nimmt den Text aus Spalte 1 auf
-        Dim EinheitTxt As String                           'String nimmt den Text aus Spalte 3 auf
-        Dim EinkaufsortTxt As String                       'String nimmt den Text aus Spalte 5 auf
+        Dim MengeTxt As String                             'String nimmt den Text aus Spalte 1 auf
+        Dim ArtikelTxt As String                           'String nimmt den Text aus Spalte 3 auf
+        Dim PreisTxt As String                             'String nimmt den Text aus Spalte 5 auf
         Try
             With TabLebensmittel
 
@@ -33,11 +33,11 @@ Partial Public Class frmEinkaufszettel
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
-                            ArtikelTxt = CType(.GetData(CellRow, 1), String)
+                            MengeTxt = CType(.GetData(CellRow, 1), String)
                             editorTxt.SelectionStart = 0
                             ' An empty cell gives Nothing, so .Length throws and the Catch below
                             ' shows the message.
-                            editorTxt.SelectionLength = ArtikelTxt.Length
+                            editorTxt.SelectionLength = MengeTxt.Length
                         Case 2                             'Spalte 2 Combobox
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
@@ -46,9 +46,9 @@ Partial Public Class frmEinkaufszettel
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
-                            EinheitTxt = CType(.GetData(CellRow, 3), String)
+                            ArtikelTxt = CType(.GetData(CellRow, 3), String)
                             editorTxt.SelectionStart = 0
-                            editorTxt.SelectionLength = EinheitTxt.Length
+                            editorTxt.SelectionLength = ArtikelTxt.Length
                         Case 4                             'Spalte 4
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
@@ -57,9 +57,9 @@ Partial Public Class frmEinkaufszettel
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
-                            EinkaufsortTxt = CType(.GetData(CellRow, 5), String)
+                            PreisTxt = CType(.GetData(CellRow, 5), String)
                             editorTxt.SelectionStart = 0
-                            editorTxt.SelectionLength = EinkaufsortTxt.Length
+                            editorTxt.SelectionLength = PreisTxt.Length
                         Case 6                             'Spalte 6
                         Case 7                             'Spalte 7
                         Case 8                             'Spalte 8
@@ -106,7 +106,7 @@ Partial Public Class frmEinkaufszettel
         ' second edit. Errors are caught inside, so the reset at the end is always reached.
         NoRowColChange = True
         Dim RowNewRow As Int32 = 0
-        Dim ArtikelTxt As String
+        Dim MengeTxt As String
         With TabLebensmittel
             If chkAlphabet.Checked Then                         'Ist Alphabetische Sortierung ausgewählt, wird die Sortierung aufgehoben, damit der Neue Eintrag an der letzten Stell der Liste erscheint.
                 ' Sorting by column 9 puts the rows back in insertion order before a row is added,
@@ -150,9 +150,9 @@ Partial Public Class frmEinkaufszettel
                 .SelectionMode = SelectionModeEnum.Cell
                 .Select(.Row, .Col)
                 .StartEditing(.Row, .Col)               'ist sehr wichtig, sonst kommt man nicht direkt in die Edit Länge, es braucht erst ein erneutes klicken bis die Spalte bearbeit werden kann.
-                ArtikelTxt = CType(TabLebensmittel.GetData(.Row, .Col), String)
+                MengeTxt = CType(TabLebensmittel.GetData(.Row, .Col), String)
                 editorTxt.SelectionStart = 0
-                editorTxt.SelectionLength = ArtikelTxt.Length
+                editorTxt.SelectionLength = MengeTxt.Length
             Catch ex As Exception
                 MessageBox.Show("Fehler in Modul [neue Zeile] " & ex.Message)
             End Try
@@ -207,7 +207,7 @@ Partial Public Class frmEinkaufszettel
         lblSumAusw.Text = Format(Summe, "Standard")
     End Sub
 
-    Private Sub SumCheckBoxFavotiten()
+    Private Sub SumCheckBoxFavoriten()
         Dim Summe As Decimal
         If TabLebensmittel.Rows.Count > 1 Then
             For RowNummer As Integer = 1 To TabLebensmittel.Rows.Count - 1
@@ -226,7 +226,7 @@ Partial Public Class frmEinkaufszettel
     ''' When MouseClick fires, Checked already holds the new state. Toggling with the keyboard
     ''' raises no MouseClick, so only mouse clicks re-sort.
     ''' </summary>
-    Private Sub CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkAlphabet.MouseClick
+    Private Sub chkAlphabet_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkAlphabet.MouseClick
         If chkAlphabet.Checked Then                     'Checkbox wird als Schalter benutzt, wenn angeklickt Tabelle nach zweiter Spalte Sortieren
             TabLebensmittel.Sort(SortFlags.Ascending, 3)
             chkAlphabet.Text = "Sortierung manuell"
@@ -380,7 +380,7 @@ Partial Public Class frmEinkaufszettel
             mnuDelArtikel.Enabled = False
         End If
         SummeAuswahl()
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
         SumCheckBoxAuswahl()
         btnAlle.Enabled = True
 
@@ -404,7 +404,7 @@ Partial Public Class frmEinkaufszettel
         Next
         OptionFarbe()
         SummeAlle()
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
         SumCheckBoxAuswahl()
         mnuDelArtikel.Enabled = True
 
@@ -429,7 +429,7 @@ Partial Public Class frmEinkaufszettel
             .Styles.Alternate.BackColor = Color.White
         End With
         SummeAlle()
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
         SumCheckBoxAuswahl()
         Auswahl = "auswahl"
         btnAlle.Enabled = True
@@ -457,15 +457,14 @@ Partial Public Class frmEinkaufszettel
         End If
         FolderDialog.Dispose()
 
-        Dim myDocumentsPath As String = FolderDialog.SelectedPath                'Pfad für Dok. zurückgeben 
-        Dim Verzeichnis As String = myDocumentsPath
+        Dim Verzeichnis As String = FolderDialog.SelectedPath                    'Pfad für Dok. zurückgeben 
         ' The backslash is added before the file name is appended. A drive root such as "C:\"
         ' already ends with one.
         If Not Verzeichnis.EndsWith("\") Then Verzeichnis &= "\"
 
         Dim Tabelle As String = "Einkaufszettel"
         ' The name holds only the unpadded day, month and year, so there is one file per day.
-        Dim Datum As String = Verzeichnis & "Einkaufszettel " & Now.Day & " " & Now.Month & " " & Now.Year & ".xls"
+        Dim Datei As String = Verzeichnis & "Einkaufszettel " & Now.Day & " " & Now.Month & " " & Now.Year & ".xls"
         ' The alternate and frozen backgrounds are set to white before saving. OptionFarbe is
         ' called once the file is written.
         With TabLebensmittel.Styles
@@ -476,20 +475,20 @@ Partial Public Class frmEinkaufszettel
         ' An existing file of the same name is deleted first, so a second export on the same day
         ' replaces it. If the file is locked, the error is shown and nothing is exported.
         Try
-            If My.Computer.FileSystem.FileExists(Datum) Then
-                Kill(Datum)
+            If My.Computer.FileSystem.FileExists(Datei) Then
+                Kill(Datei)
             End If
 
             ' IncludeFixedCells writes the header row as well.
-            TabLebensmittel.SaveExcel(Datum, Tabelle, FileFlags.IncludeFixedCells)
+            TabLebensmittel.SaveExcel(Datei, Tabelle, FileFlags.IncludeFixedCells)
         Catch ex As Exception
-            MessageBox.Show("Fehler beim Schreiben der Datei " & Datum & vbNewLine & ex.Message, "Einkaufszettel exportieren", _
+            MessageBox.Show("Fehler beim Schreiben der Datei " & Datei & vbNewLine & ex.Message, "Einkaufszettel exportieren", _
                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             OptionFarbe()
             Exit Sub
         End Try
 
-        MessageBox.Show("Einkaufszettel wurde unter  " & Datum & " gespeichert.",
+        MessageBox.Show("Einkaufszettel wurde unter  " & Datei & " gespeichert.",
                     "Einkaufszettel exportieren",
                     MessageBoxButtons.OK,
                     MessageBoxIcon.Information,
@@ -497,7 +496,7 @@ Partial Public Class frmEinkaufszettel
         OptionFarbe()
         ' The path is quoted because the file name always contains spaces. /select opens the
         ' folder with the file highlighted.
-        Process.Start("explorer", "/e,/select,""" & Datum & """")
+        Process.Start("explorer", "/e,/select,""" & Datei & """")
     End Sub
 
 #End Region

@@ -122,7 +122,7 @@ Partial Public Class frmEinkaufszettel
         End With
         SummeAlle()
 
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
 
         SumCheckBoxAuswahl()
         Auswahl = "favoriten"
@@ -445,7 +445,7 @@ Partial Public Class frmEinkaufszettel
 
         SummeAuswahl()
 
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
 
         SumCheckBoxAuswahl()
         btnAlle.Enabled = True
@@ -489,7 +489,7 @@ Partial Public Class frmEinkaufszettel
 
         SummeAuswahl()
 
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
 
         SumCheckBoxAuswahl()
         btnAlle.Enabled = True
@@ -534,7 +534,7 @@ Partial Public Class frmEinkaufszettel
 
         SummeAuswahl()
 
-        SumCheckBoxFavotiten()
+        SumCheckBoxFavoriten()
 
         SumCheckBoxAuswahl()
         btnAlle.Enabled = True
@@ -666,7 +666,7 @@ Partial Public Class frmEinkaufszettel
     ''' Sorts by shop (column 4) and clears the alphabetical checkbox so only one sort option
     ''' appears checked.
     ''' </summary>
-    Private Sub CheckBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkEinkaufsort.MouseClick
+    Private Sub chkEinkaufsort_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkEinkaufsort.MouseClick
         TabLebensmittel.Sort(SortFlags.Ascending, 4)
         chkAlphabet.Checked = False
 

@@ -109,7 +109,7 @@ Partial Public Class frmEinkaufszettel
                 ' Totals and checkbox counts are recomputed before saving, so the saved file and
                 ' the labels agree.
                 SummeAlle()
-                SumCheckBoxFavotiten()
+                SumCheckBoxFavoriten()
                 SumCheckBoxAuswahl()
                 SaveGridEkz()
             Else
@@ -372,15 +372,15 @@ Partial Public Class frmEinkaufszettel
         ' DayOfWeek.ToString always gives the English name whatever the culture, so it is mapped
         ' to the German folder name. Every backup on the same weekday goes to the same folder,
         ' giving at most seven folders under the chosen path.
-        Dim WC As String = Now.DayOfWeek.ToString
-        Select Case WC
-            Case "Saturday" : WC = "Samstag"
-            Case "Sunday" : WC = "Sonntag"
-            Case "Monday" : WC = "Montag"
-            Case "Tuesday" : WC = "Dienstag"
-            Case "Wednesday" : WC = "Mittwoch"
-            Case "Thursday" : WC = "Donnerstag"
-            Case "Friday" : WC = "Freitag"
+        Dim Wochentag As String = Now.DayOfWeek.ToString
+        Select Case Wochentag
+            Case "Saturday" : Wochentag = "Samstag"
+            Case "Sunday" : Wochentag = "Sonntag"
+            Case "Monday" : Wochentag = "Montag"
+            Case "Tuesday" : Wochentag = "Dienstag"
+            Case "Wednesday" : Wochentag = "Mittwoch"
+            Case "Thursday" : Wochentag = "Donnerstag"
+            Case "Friday" : Wochentag = "Freitag"
         End Select
         Dim folder As New FolderBrowserDialog
         Dim gleich As Boolean
@@ -404,7 +404,7 @@ Partial Public Class frmEinkaufszettel
                 pSicherung &= "\"
             End If
             ' The weekday folder is created before the copy if it does not exist yet.
-            pSicherung = pSicherung & WC & "\"
+            pSicherung = pSicherung & Wochentag & "\"
             If Not gleich AndAlso Directory.Exists(pSicherung) = False Then
                 Directory.CreateDirectory(pSicherung)
             End If
