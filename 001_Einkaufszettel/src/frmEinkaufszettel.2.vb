@@ -24,10 +24,6 @@ Partial Public Class frmEinkaufszettel
         If Not pfadInfo.EndsWith("\") Then
             pfadInfo &= "\"
         End If
-        pfadInfo = pfadInfo
-        If Not pfadInfo.EndsWith("\") Then
-            pfadInfo &= "\"
-        End If
         pfadInfo &= "EinkzSizeInfo.dat"
 
         ' The old size file is deleted and rewritten whole each time the form closes.

@@ -184,7 +184,7 @@ Partial Public Class frmEinkaufszettel
         Dim Summe As Decimal
         If TabLebensmittel.Rows.Count > 1 Then
             For RowNummer As Integer = 1 To TabLebensmittel.Rows.Count - 1
-                If CType(TabLebensmittel.Rows(RowNummer), RowCol).Visible Then
+                If TabLebensmittel.Rows(RowNummer).Visible Then
                     ' Hidden rows are skipped, so this totals only what the current filter shows.
                     ' An empty cell (Nothing) counts as 0.
                     Summe += CType(TabLebensmittel.GetData(RowNummer, 6), Decimal)
@@ -199,7 +199,7 @@ Partial Public Class frmEinkaufszettel
             For RowNummer As Integer = 1 To TabLebensmittel.Rows.Count - 1
                 ' Only rows that are both visible and ticked in column 7 are added. And does not
                 ' short-circuit, so column 7 is read for hidden rows too.
-                If (CType(TabLebensmittel.Rows(RowNummer), RowCol).Visible And (TabLebensmittel.GetData(RowNummer, 7) = True)) Then
+                If (TabLebensmittel.Rows(RowNummer).Visible And (TabLebensmittel.GetData(RowNummer, 7) = True)) Then
                     Summe += CType(TabLebensmittel.GetData(RowNummer, 6), Decimal)
                 End If
             Next
@@ -211,7 +211,7 @@ Partial Public Class frmEinkaufszettel
         Dim Summe As Decimal
         If TabLebensmittel.Rows.Count > 1 Then
             For RowNummer As Integer = 1 To TabLebensmittel.Rows.Count - 1
-                If (CType(TabLebensmittel.Rows(RowNummer), RowCol).Visible And (TabLebensmittel.GetData(RowNummer, 8) = True)) Then
+                If (TabLebensmittel.Rows(RowNummer).Visible And (TabLebensmittel.GetData(RowNummer, 8) = True)) Then
                     Summe += CType(TabLebensmittel.GetData(RowNummer, 6), Decimal)
                 End If
             Next
@@ -246,9 +246,7 @@ Partial Public Class frmEinkaufszettel
             If .Rows.Count > 1 Then
                 For i = 1 To CType(.Rows.Count - 1, Int16)
                     If .GetData(i, 4) <> "" Then            'Wenn spalte 5 für die Zeile nicht leer
-                        If .GetData(i, 4) <> "" Then        'mach das
-                            cboMarkt.Items.Add(.GetData(i, 4))
-                        End If
+                        cboMarkt.Items.Add(.GetData(i, 4))
                     End If
                 Next
             End If
@@ -265,9 +263,7 @@ Partial Public Class frmEinkaufszettel
             If .Rows.Count > 1 Then
                 For i As Int16 = 1 To CType(.Rows.Count - 1, Int16)
                     If .GetData(i, 2) <> "" Then            'Wenn spalte 3 für die Zeile nicht leer
-                        If .GetData(i, 2) <> "" Then        'mach das
-                            cboEinheit.Items.Add(.GetData(i, 2))
-                        End If
+                        cboEinheit.Items.Add(.GetData(i, 2))
                     End If
                 Next
             End If
@@ -350,8 +346,6 @@ Partial Public Class frmEinkaufszettel
 
         ' "Gruppenfilter" and an empty choice apply no filter, and row visibility stays as it was.
         If ItemCode = "Gruppenfilter" Or ItemCode = "" Then     'Hier nur das Grid Filtern nach der Auswahl im Cbox1
-            Exit Sub
-        ElseIf ItemCode = "" Then
             Exit Sub
         Else
             foundItemMarkt = False

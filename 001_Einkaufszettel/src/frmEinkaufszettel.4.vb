@@ -33,7 +33,6 @@ Partial Public Class frmEinkaufszettel
         ' NoRowColChange stays True while the selection is moved in code below and is set back
         ' to False at the end.
         NoRowColChange = True
-        a = -1
 
         With TabLebensmittel
 
@@ -189,8 +188,7 @@ Partial Public Class frmEinkaufszettel
     ''' before printing.
     ''' </summary>
     Private Sub btnPrintAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintAll.Click
-        Dim alteauswahl As String = ""
-        alteauswahl = Auswahl
+        Dim alteauswahl As String = Auswahl
 
         NoRowColChange = True
 
@@ -222,7 +220,6 @@ Partial Public Class frmEinkaufszettel
             ' PageSettings margins are in hundredths of an inch, so 200 is two inches.
             psp.Margins.Left = 200
             psp.Margins.Top = 200
-            psp = Nothing
             ' The print font is a fixed 11 pt, whatever the window scaling was.
             .Font = New Font(.Font.Name, 11, FontStyle.Regular)
             .PrintParameters.HeaderFont = New Font("Arial", 12, FontStyle.Regular)
@@ -267,8 +264,7 @@ Partial Public Class frmEinkaufszettel
     ''' again afterwards.
     ''' </summary>
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        Dim alteauswahl As String = ""
-        alteauswahl = Auswahl
+        Dim alteauswahl As String = Auswahl
         NoRowColChange = True
 
 
@@ -298,7 +294,6 @@ Partial Public Class frmEinkaufszettel
             Dim psp As PageSettings = pdl.DefaultPageSettings
             psp.Margins.Left = 200
             psp.Margins.Top = 200
-            psp = Nothing
             .Font = New Font(.Font.Name, 11, FontStyle.Regular)
             .PrintParameters.HeaderFont = New Font("Arial", 12, FontStyle.Regular)
             .PrintParameters.FooterFont = New Font("Arial", 10, FontStyle.Italic)
@@ -338,8 +333,7 @@ Partial Public Class frmEinkaufszettel
     ''' total comes from lblSumFav.
     ''' </summary>
     Private Sub btnPrintFavoriten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintFavoriten.Click
-        Dim alteauswahl As String = ""
-        alteauswahl = Auswahl
+        Dim alteauswahl As String = Auswahl
         NoRowColChange = True
 
 
@@ -366,7 +360,6 @@ Partial Public Class frmEinkaufszettel
             Dim psp As PageSettings = pdl.DefaultPageSettings
             psp.Margins.Left = 200
             psp.Margins.Top = 200
-            psp = Nothing
             .Font = New Font(.Font.Name, 11, FontStyle.Regular)
             .PrintParameters.HeaderFont = New Font("Arial", 12, FontStyle.Regular)
             .PrintParameters.FooterFont = New Font("Arial", 10, FontStyle.Italic)
@@ -587,9 +580,6 @@ Partial Public Class frmEinkaufszettel
         If s.EndsWith("\") = False Then
             s = s & "\"
         End If
-        If s.EndsWith("\") = False Then
-            s = s & "\"
-        End If
 
         s = s & "OptionenEkz.dat"
 
@@ -617,9 +607,6 @@ Partial Public Class frmEinkaufszettel
     Private Sub LadeOptionenEkz()
 
         Dim s As String = PfadUser
-        If s.EndsWith("\") = False Then
-            s = s & "\"
-        End If
         If s.EndsWith("\") = False Then
             s = s & "\"
         End If

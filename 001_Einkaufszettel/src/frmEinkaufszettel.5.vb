@@ -54,10 +54,8 @@ Partial Public Class frmEinkaufszettel
         TabLebensmittel.LoadGrid(pfLebensm, FileFormatEnum.TextTab, FileFlags.None, Encoding.Unicode)
         NoRowColChange = False
         SpaltenBreiteAnpassen()
-        Dim sortFlag As SortFlags
-        sortFlag = SortFlags.Ascending
-        ' Sort by the article name in column 9, ascending.
-        TabLebensmittel.Sort(sortFlag, 9)
+        ' Sort by the order number in column 9, ascending: the manual order.
+        TabLebensmittel.Sort(SortFlags.Ascending, 9)
     End Sub
 
     'FARBE

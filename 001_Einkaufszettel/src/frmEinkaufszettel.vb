@@ -11,7 +11,6 @@ Partial Public Class frmEinkaufszettel
     Dim h As Long
     Dim l As Long
     Dim t As Long
-    Dim i As Integer = 0
     Dim OnLoadNoWork As Boolean
     Dim AuswMarkt As Boolean
     Dim SizeFaktor As Single = 1
