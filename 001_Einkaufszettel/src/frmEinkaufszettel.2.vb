@@ -60,9 +60,9 @@ Partial Public Class frmEinkaufszettel
 
         'wenn Drivetype 2 dann haben wir kein Admin Recht
         lw = My.Computer.FileSystem.GetDriveInfo(pDrive).DriveType
-        ' DriveType 2 is Removable. On such a drive the data lives in a Daten folder beside the
-        ' program, created further down.
-        If lw = 2 Then
+        ' On a removable drive the data lives in a Daten folder beside the program, created
+        ' further down.
+        If lw = IO.DriveType.Removable Then
             PfadUser = My.Application.Info.DirectoryPath
             If Not PfadUser.EndsWith("\") Then PfadUser &= "\"
             PfadUser &= "Daten"
@@ -201,7 +201,7 @@ Partial Public Class frmEinkaufszettel
             .Cols(5).TextAlign = TextAlignEnum.RightCenter
             .Cols(6).DataType = GetType(Decimal)                    'Summe Preis
             .Cols(6).Format = "#,##0.00"
-            .Cols(6).AllowEditing = 0
+            .Cols(6).AllowEditing = False
             .Cols(6).StyleDisplay.BackColor = Color.GhostWhite      'und Farbe
 
             .Cols(7).TextAlign = TextAlignEnum.RightCenter          'Checkbox Favoriten 

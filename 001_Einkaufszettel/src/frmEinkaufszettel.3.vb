@@ -87,7 +87,7 @@ Partial Public Class frmEinkaufszettel
         If e.Col > 4 And e.Col < 7 Then                         'Nur Zahlen und Punkt und Kommata zulassen
             Select Case e.KeyChar
                 Case "0"c To "9"c
-                Case ","c, "."c, Chr(&H8)                       'Backspace Chr(&H8), wird benötigt, damit die Zahlen gelöscht werden können
+                Case ","c, "."c, ControlChars.Back              'Backspace, wird benötigt, damit die Zahlen gelöscht werden können
                 Case Chr(Keys.Return)
                 Case Else
                     e.Handled = True

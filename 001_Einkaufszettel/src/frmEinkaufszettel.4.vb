@@ -549,7 +549,7 @@ Partial Public Class frmEinkaufszettel
             Dim v As Long = 0L
 
             ' 15 pixels are reserved for a visible scrollbar.
-            If .ScrollBarsVisible <> 0 Then
+            If .ScrollBarsVisible <> ScrollBars.None Then
                 v += 15
             End If
 

@@ -48,8 +48,7 @@ Partial Public Class frmEinkaufszettel
         NoRowColChange = True
         Opacity = 0.8
         My.Forms.frmImportKunden.ShowDialog()
-        ' Opacity ranges from 0 to 1, so 100 gives a fully opaque form.
-        Opacity = 100
+        Opacity = 1
         ' The file is read as tab-separated Unicode text and must be written in the same format.
         TabLebensmittel.LoadGrid(pfLebensm, FileFormatEnum.TextTab, FileFlags.None, Encoding.Unicode)
         NoRowColChange = False
