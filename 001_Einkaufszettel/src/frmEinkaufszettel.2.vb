@@ -204,10 +204,10 @@ Partial Public Class frmEinkaufszettel
             .Cols(6).AllowEditing = False
             .Cols(6).StyleDisplay.BackColor = Color.GhostWhite      'und Farbe
 
-            .Cols(7).TextAlign = TextAlignEnum.RightCenter          'Checkbox Favoriten 
+            .Cols(7).TextAlign = TextAlignEnum.RightCenter          'Checkbox Auswahl
             .Cols(7).DataType = GetType(Boolean)
 
-            .Cols(8).TextAlign = TextAlignEnum.RightCenter          'Checkbox alle
+            .Cols(8).TextAlign = TextAlignEnum.RightCenter          'Checkbox Favoriten
             .Cols(8).DataType = GetType(Boolean)
 
             .Cols(2).Editor = Me.editorEinheit                      'Eigener Editor für die Einheiten

@@ -3,12 +3,6 @@ Imports C1.Win.C1FlexGrid                                  'Ein paar Imports dam
 Partial Public Class frmEinkaufszettel
     Inherits System.Windows.Forms.Form
 
-#Region "Globals"                                         'Globale Variablen die im ganzen Formular benötigt werden.
-#End Region
-
-
-#Region "Variablen von Tabelle 1"
-#End Region
 #Region "Events von Grid TabLebensmittel"
 
     Private Sub TabLebensmittel_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles TabLebensmittel.AfterRowColChange
@@ -42,18 +36,18 @@ Partial Public Class frmEinkaufszettel
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
-                        Case 3                             'Spalte 3 Combobox
+                        Case 3                             'Spalte 3
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
                             ArtikelTxt = CType(.GetData(CellRow, 3), String)
                             editorTxt.SelectionStart = 0
                             editorTxt.SelectionLength = ArtikelTxt.Length
-                        Case 4                             'Spalte 4
+                        Case 4                             'Spalte 4 Combobox
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
-                        Case 5                             'Spalte 5 Combobox
+                        Case 5                             'Spalte 5
                             .SelectionMode = SelectionModeEnum.Cell
                             .Select(CellRow, CellCol)
                             .StartEditing(CellRow, CellCol)
@@ -550,9 +544,5 @@ Partial Public Class frmEinkaufszettel
         txtFind.SelectionStart = 0
         txtFind.SelectionLength = txtFind.TextLength
     End Sub
-
-#Region "Window Form Designer Erzeugter Code"
-#End Region
-
 
 End Class

@@ -12,12 +12,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmEinkaufszettel
     Inherits System.Windows.Forms.Form
 
-
-#Region "Variablen"
-
-
-#End Region
-
 #Region "Suchen"
 
     ''' <summary>
@@ -133,7 +127,7 @@ Partial Public Class frmEinkaufszettel
 
 #End Region
 
-#Region "Panle verschieben"
+#Region "Schrift anpassen"
 
     ''' <summary>
     ''' AlteBreite and AlteHoehe are 0 until a reference size is stored. Dividing by them would

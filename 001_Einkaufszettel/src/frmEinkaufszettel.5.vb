@@ -151,7 +151,7 @@ Partial Public Class frmEinkaufszettel
         Next
         file = pfadEKZ & "Favoriten.dat"
 
-        ' Column 8 is the favourite checkbox. Column 9 holds the article name that is stored for
+        ' Column 8 is the favourite checkbox. Column 9 holds the order number that is stored for
         ' it.
         anz = 0            'Anzahl Checkboxen
         For i = 1 To (TabLebensmittel.Rows.Count - 1) 'Schleife über alle Zeilen
@@ -222,8 +222,8 @@ Partial Public Class frmEinkaufszettel
                         For i = 1 To (TabLebensmittel.Rows.Count - 1)
                             j = 1
                             Do
-                                ' A row is ticked when its name equals any of the 30 stored slots.
-                                ' The "0" filler slots only match a row whose name is "0".
+                                ' A row is ticked when its order number equals any of the 30 stored
+                                ' slots. The "0" filler slots only match a row whose number is "0".
                                 If TabLebensmittel.GetData(i, 9) = zeile(j) Then  'Bezeichnung gefunden
                                     TabLebensmittel.SetData(i, 8, True)
                                     ' foundFav stays True until cboFav_DropDownClosed resets it.
