@@ -76,7 +76,7 @@ Module Gobale_Variablen
     Public NoRowColChange As Boolean
     Public NoSave As Boolean
     Public NoSplash As Boolean
-    Public NewAdr As Boolean
+    Public RezeptUebernommen As Boolean
     Public ShowTab As Boolean
     Public Filter As Boolean
     Public EditDoc As Boolean

@@ -116,7 +116,7 @@ Public Class frmExtras
     End Sub
 
     ' Programmaufruf 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenLink_1.Click
+    Private Sub btnOpenLink_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenLink_1.Click
 
         Try
 

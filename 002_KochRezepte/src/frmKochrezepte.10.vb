@@ -105,7 +105,7 @@ Partial Public Class frmKochrezepte
     End Sub
 
     Private Sub imgNew_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles imgNew.MouseClick
-        NewAddress()
+        NeuesRezept()
     End Sub
 
     ''' <summary>Zeigt nach einem Filter wieder alle Rezepte.</summary>
@@ -177,7 +177,7 @@ Partial Public Class frmKochrezepte
     End Sub
 
     ''' <summary>Tabelle einfügen, Reihe unten oder oben, Zellen verbinden, Tabelle einstellen.</summary>
-    Private Sub tlbTabelle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub tlbTabelleEinfuegen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         tlbTabelleEinfuegen.Click, tlbReiheUnten.Click, btnReiheOben.Click, tlbZellenVerbinden.Click, btnTableEinstellen.Click
         Dim text As TXTextControl.TextControl = AktiverText()
         If text Is Nothing Then Exit Sub

@@ -204,7 +204,7 @@ Partial Public Class frmKochrezepte
 
         If List1.Rows.Count > 0 Then Call FelderLaden()
         ' Rows.Count includes the fixed header row, so a count of 1 means no recipe is loaded.
-        If List1.Rows.Count = 1 Or List1.Rows.Count = 0 Then Call NewAddress()
+        If List1.Rows.Count = 1 Or List1.Rows.Count = 0 Then Call NeuesRezept()
 
         Image1.AllowDrop = True
         ' Row 0 is the header, so row 1 is the first recipe.

@@ -41,12 +41,12 @@ Partial Public Class frmKochrezepte
 
     End Sub
 
-    Private Sub mnuNeuAdr_Click(sender As Object, e As EventArgs) Handles mnuNeuesRezept.Click
-        NewAddress()
+    Private Sub mnuNeuesRezept_Click(sender As Object, e As EventArgs) Handles mnuNeuesRezept.Click
+        NeuesRezept()
     End Sub
 
-    Private Sub _Toolbar1_Button3_Click(sender As Object, e As EventArgs) Handles tlbNew.Click
-        NewAddress()
+    Private Sub tlbNew_Click(sender As Object, e As EventArgs) Handles tlbNew.Click
+        NeuesRezept()
     End Sub
 
     Private Sub Image1_DragDrop(sender As Object, e As DragEventArgs) Handles Image1.DragDrop
@@ -68,7 +68,7 @@ Partial Public Class frmKochrezepte
         End Try
     End Sub
 
-    Private Sub Image1_DragEnter1(sender As Object, e As DragEventArgs) Handles Image1.DragEnter
+    Private Sub Image1_DragEnter(sender As Object, e As DragEventArgs) Handles Image1.DragEnter
         ' The Copy effect is set only when files are dragged. Any other data keeps the default
         ' effect, so DragDrop is not raised for it.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
@@ -86,7 +86,7 @@ Partial Public Class frmKochrezepte
         List1.Focus()
     End Sub
 
-    Private Sub _Toolbar1_Button10_Click(sender As Object, e As EventArgs) Handles tlbTabelle.Click
+    Private Sub tlbTabelle_Click(sender As Object, e As EventArgs) Handles tlbTabelle.Click
         mnuTabellenansicht_Click(Nothing, Nothing)
     End Sub
 
@@ -204,7 +204,7 @@ Partial Public Class frmKochrezepte
     Private Sub TabControl1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl1.MouseClick
 
         Dim filterTxt As String = ""
-        Dim tlbIndex As Integer = 0
+        Dim r As Integer = 0
         Dim SelTab As String = TabControl1.SelectedTab.Text
         Dim NewFilter As Boolean = False
         Dim lnkRow As Integer = 0
@@ -214,8 +214,8 @@ Partial Public Class frmKochrezepte
             .Visible = False
 
             If SelTab = "Alle" Then
-                For tlbIndex = 1 To .Rows.Count - 1
-                    .Rows(tlbIndex).Visible = True
+                For r = 1 To .Rows.Count - 1
+                    .Rows(r).Visible = True
                 Next
                 mnuListShowAlle.Enabled = False
                 List1.Styles.Alternate.BackColor = actColor
@@ -227,9 +227,9 @@ Partial Public Class frmKochrezepte
                 List1.RowSel = 1
 
             Else
-                For tlbIndex = 1 To .Rows.Count - 1
+                For r = 1 To .Rows.Count - 1
 
-                    filterTxt = CStr(.GetData(tlbIndex, 2))
+                    filterTxt = CStr(.GetData(r, 2))
                     If filterTxt <> "" Then filterTxt = filterTxt.Substring(0, 1)
                     filterTxt = UCase(filterTxt)
 
@@ -237,13 +237,13 @@ Partial Public Class frmKochrezepte
 
                         ' lnkRow keeps the first matching row so the list can scroll to it.
                         If Not NewFilter Then
-                            lnkRow = tlbIndex
+                            lnkRow = r
                         End If
                         NewFilter = True
-                        .Rows(tlbIndex).Visible = True
+                        .Rows(r).Visible = True
 
                     Else
-                        .Rows(tlbIndex).Visible = False
+                        .Rows(r).Visible = False
                     End If
                 Next
                 mnuListShowAlle.Enabled = True
@@ -254,8 +254,8 @@ Partial Public Class frmKochrezepte
             ' If no row matches, every row is shown again and the selection returns to tab 26. The
             ' search box selects the same tab.
             If Not NewFilter Then
-                For tlbIndex = 1 To .Rows.Count - 1
-                    .Rows(tlbIndex).Visible = True
+                For r = 1 To .Rows.Count - 1
+                    .Rows(r).Visible = True
                 Next
                 mnuListShowAlle.Enabled = False
                 List1.Styles.Alternate.BackColor = actColor
@@ -304,7 +304,7 @@ Partial Public Class frmKochrezepte
             End If
 
             ' If only the header row is left, a new recipe is created so the fields have a record.
-            If List1.Rows.Count() < 2 Then NewAddress()
+            If List1.Rows.Count() < 2 Then NeuesRezept()
 
         End If
 
@@ -331,7 +331,7 @@ Partial Public Class frmKochrezepte
 
     End Sub
 
-    Private Sub _Toolbar1_Button6_Click(sender As Object, e As EventArgs) Handles tlbFoto.Click
+    Private Sub tlbFoto_Click(sender As Object, e As EventArgs) Handles tlbFoto.Click
         mnuScan_Click(Nothing, Nothing)
     End Sub
 
@@ -494,7 +494,7 @@ Partial Public Class frmKochrezepte
         List1.Styles.Alternate.BackColor = actColor
     End Sub
 
-    Private Sub mnuAdrDelete_Click(sender As Object, e As EventArgs) Handles mnuRezeptDelete.Click
+    Private Sub mnuRezeptDelete_Click(sender As Object, e As EventArgs) Handles mnuRezeptDelete.Click
         Loeschen()
     End Sub
 

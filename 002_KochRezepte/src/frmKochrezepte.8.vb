@@ -237,7 +237,7 @@ Partial Public Class frmKochrezepte
         cmdDruckAnm_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tlbSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbEinkZettDrucken.Click
+    Private Sub tlbEinkZettDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbEinkZettDrucken.Click
         cmdDruckAnm_Click(Nothing, Nothing)
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class frmKochrezepte
     End Sub
 
     Private Sub mnuNewRez_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewRez.Click
-        NewAddress()
+        NeuesRezept()
     End Sub
 
     Private Sub mnuHTMLm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHTMLm.Click

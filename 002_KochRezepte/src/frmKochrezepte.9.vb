@@ -142,7 +142,7 @@ Partial Public Class frmKochrezepte
     ''' Legt ein neues Rezept mit eigener Kennung an; frmNeu fragt Bezeichnung, Kategorie und
     ''' Land/Region ab. Wird frmNeu abgebrochen, wird die neue Zeile wieder entfernt.
     ''' </summary>
-    Private Sub NewAddress()
+    Private Sub NeuesRezept()
         Dim Dn() As String = New String(6) {Now.Year, Now.Month, Now.Day, Now.Hour, Now.Minute, Now.Second, Now.Millisecond}
         Dim nKenn As String = String.Concat(Dn)
         Dim newRow As Integer
@@ -153,12 +153,12 @@ Partial Public Class frmKochrezepte
         List1.SetData(newRow, Kennung, nKenn)
         List1.Row = newRow
         NoRowColChange = False
-        NewAdr = False
+        RezeptUebernommen = False
         Dim neu As New frmNeu()
         neu.ShowDialog()
         neu.Dispose()
-        If NewAdr Then
-            NewAdr = False
+        If RezeptUebernommen Then
+            RezeptUebernommen = False
             List1.SetData(newRow, Bezeichnung, txtBezeichnung.Text)
             List1.SetData(newRow, Kategorie, cboKategorie.Text)
             List1.SetData(newRow, LandRegion, txtLandRegion.Text)

@@ -83,7 +83,7 @@ Partial Public Class frmKochrezepte
         Me.Opacity = 1
     End Sub
 
-    Private Sub _Toolbar1_Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDuplizieren.Click
+    Private Sub tlbDuplizieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDuplizieren.Click
         ' Handlers called with Nothing for sender and e must not use those arguments.
         mnuDatCopy_Click(Nothing, Nothing)
     End Sub
@@ -109,7 +109,7 @@ Partial Public Class frmKochrezepte
         Me.Picture1.Image = Nothing
     End Sub
     ' Löschen
-    Private Sub _Toolbar1_Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDelete.Click
+    Private Sub tlbDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDelete.Click
         Loeschen()
     End Sub
 
@@ -117,13 +117,13 @@ Partial Public Class frmKochrezepte
         Loeschen()
     End Sub
 
-    Private Sub _Toolbar1_Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbRezeptDrucken.Click
+    Private Sub tlbRezeptDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbRezeptDrucken.Click
         ' The table and both texts are written to disk before the recipe print starts.
         Savelist1()
         mnuRezeptPrint_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub _Toolbar1_Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbListeDrucken.Click
+    Private Sub tlbListeDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbListeDrucken.Click
         mnuListeDrucken_Click(Nothing, Nothing)
     End Sub
 

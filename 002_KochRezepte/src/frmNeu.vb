@@ -29,7 +29,7 @@ Friend Class frmNeu
         sFilename = PfadUser & "ListeBezeichnung.txt"
         ComboBezeichnung_Read(sFilename)
         sFilename = PfadUser & "ListeLandRegion.txt"
-        ComboStrasse_Read(sFilename)
+        ComboLandRegion_Read(sFilename)
 
         Me.lblMeldung1.Text = "Bestätigen Sie bitte alle Eingaben jeweils mit der " & vbCrLf & "[TAB] oder [ENTER] Taste!"
 
@@ -47,7 +47,7 @@ Friend Class frmNeu
     ''' The values go to the main window first. Then all three list files are rewritten, even when
     ''' nothing was added.
     ''' </summary>
-    Private Sub Command1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOk.Click
+    Private Sub cmdOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOk.Click
 
         With frmKochrezepte
             .cboKategorie.Text = cboKategorie.Text
@@ -59,14 +59,14 @@ Friend Class frmNeu
         sFilename = PfadUser & "ListeBezeichnung.txt"
         ComboBezeichnung_Save(sFilename)
         sFilename = PfadUser & "ListeLandRegion.txt"
-        ComboStrasse_Save(sFilename)
+        ComboLandRegion_Save(sFilename)
 
-        NewAdr = True
+        RezeptUebernommen = True
         Me.Close()
 
     End Sub
 
-    Private Sub Command2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAbbruch.Click
+    Private Sub cmdAbbruch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAbbruch.Click
         ' Row 0 is the grid header. Two rows with an empty cell (1, 2) means the only data row is
         ' still blank, so no recipe exists yet.
         If frmKochrezepte.List1.Rows.Count = 2 And frmKochrezepte.List1.GetData(1, 2) = "" Then
@@ -89,7 +89,7 @@ Friend Class frmNeu
     End Sub
 
     '==================================================================
-    Private Sub ComboStrasse_Read(ByVal sFilename As String)
+    Private Sub ComboLandRegion_Read(ByVal sFilename As String)
         Dim intfile As Integer
         Dim datein As String = ""
         If sFilename = "" Then Exit Sub
@@ -135,7 +135,7 @@ Friend Class frmNeu
     ''' OpenMode.Output replaces the whole file with the current items, in the box's sorted order.
     ''' WriteLine quotes each entry, so a comma inside an entry is read back whole by Input.
     ''' </summary>
-    Private Sub ComboStrasse_Save(ByVal sFilename As String)
+    Private Sub ComboLandRegion_Save(ByVal sFilename As String)
         Dim intfile As Integer
 
         Try
@@ -359,7 +359,7 @@ Friend Class frmNeu
 
     End Sub
     '=============================================================================
-    Private Sub cboLandRegionTextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboLandRegion.TextChanged
+    Private Sub cboLandRegion_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboLandRegion.TextChanged
         Static bChanging As Boolean = False
         Dim sPosition As Integer
 
@@ -376,14 +376,14 @@ Friend Class frmNeu
             bChanging = False
         End With
     End Sub
-    Private Sub cboLandRegionKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboLandRegion.KeyDown
+    Private Sub cboLandRegion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboLandRegion.KeyDown
         If e.KeyCode = Keys.Enter Then cmdOk.Focus()
     End Sub
 
-    Private Sub cboLandRegionKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboLandRegion.KeyPress
+    Private Sub cboLandRegion_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboLandRegion.KeyPress
         newItem = True
     End Sub
-    Private Sub cboLandRegionLostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cboLandRegion.LostFocus
+    Private Sub cboLandRegion_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cboLandRegion.LostFocus
         If newItem = True Then
             newItem = False
             cboLandRegion.Items.Add(cboLandRegion.Text)
@@ -408,7 +408,7 @@ Friend Class frmNeu
         cboLandRegion.Text = ""
     End Sub
     '------------------------------------------------------------------------------
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRezept.Click
+    Private Sub btnRezept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRezept.Click
         Me.txtAdr.Visible = True
         Me.btnBezeichnung.Visible = True
         Me.btnKategorie.Visible = True
@@ -421,11 +421,11 @@ Friend Class frmNeu
         Me.txtAdr.Text = Me.txtAdr.Text.Replace("Kategorie", "")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBezeichnung.Click
+    Private Sub btnBezeichnung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBezeichnung.Click
         Me.cboKategorie.Text = Me.txtAdr.SelectedText
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKategorie.Click
+    Private Sub btnKategorie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKategorie.Click
         Me.cboBezeichnung.Text = Me.txtAdr.SelectedText
         If cmdOk.Enabled = False Then cmdOk.Enabled = True
     End Sub

@@ -250,16 +250,16 @@ Public Class frmTabelleKalorien
 
     Private Sub grdTabelle_AfterEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles grdTabelle.AfterEdit
 
-        Dim iGramm, iKcal, iBerechnet, isumKcal, isumGramm As Integer
+        Dim iKcalJe100g, iGramm, iBerechnet, isumKcal, isumGramm As Integer
 
         With grdTabelle
-            iGramm = .GetData(e.Row, 1)
-            iKcal = .GetData(e.Row, 2)
+            iKcalJe100g = .GetData(e.Row, 1)
+            iGramm = .GetData(e.Row, 2)
             ' Column 1 holds the kcal per 100 g copied from cal, and column 2 holds the grams the
             ' user types. The product is the same whichever value is read first. For example, 200
             ' g at 70 kcal gives 200 / 100 * 70 = 140 in column 3. Assigning to an Integer rounds,
             ' so 33 g at 95 kcal gives 31.35, stored as 31.
-            iBerechnet = iGramm / 100 * iKcal
+            iBerechnet = iKcalJe100g / 100 * iGramm
             .SetData(e.Row, 3, iBerechnet)
 
             isumGramm = .Aggregate(C1.Win.C1FlexGrid.AggregateEnum.Sum, 1, 2, (.Rows.Count - 1), 2) ' iSpalte = 2
