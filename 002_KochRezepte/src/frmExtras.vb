@@ -4,7 +4,6 @@ Imports System.Runtime.InteropServices
 
 Public Class frmExtras
 
-    Dim Process As Process
     Const EM_FMTLINES As Long = 200
 
     Private Declare Auto Function SendMessage Lib "user32" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Long
@@ -171,7 +170,6 @@ ByVal e As System.EventArgs) Handles btnClose.Click
 
         Dim Satz As Short
         Dim FNr As Integer
-        Dim a As String
         Dim verzeichniss As String
 
         Satz = 0
@@ -239,7 +237,6 @@ ByVal e As System.EventArgs) Handles btnClose.Click
     Private Sub LoadLinks()
 
         Dim FNr As Integer = FreeFile()
-        Dim a As String
         Dim Satz As Short
         Dim verzeichniss As String
 

@@ -10,19 +10,14 @@ Imports TXTextControl
 Partial Public Class frmKochrezepte
     Inherits System.Windows.Forms.Form
 
-    Dim TableID As Integer = 10
-    Dim feldEd As Boolean = False, ListEdit As Boolean = False, newItem As Boolean = False
-    Dim BetrText As String = ""
-    Dim sTel As String = ""
+    Dim feldEd As Boolean = False
     Dim AlteBreite As Single = 1024, AlteHoehe As Single = 700
     Dim SizeFaktor As Single = 1
     Dim noResize As Boolean = True
 
     Dim fLoad As Boolean = False
     Dim formLoad As Boolean = True
-    Dim suchRow As Integer = 1
     Dim NoAktivate As Boolean = False
-    Dim fSich As Boolean = False
 
     Dim BildW As Integer = 300
 

@@ -31,7 +31,6 @@ Partial Public Class frmKochrezepte
         If i = System.IO.DriveType.Removable Then
             PfadUser = My.Application.Info.DirectoryPath
             If Not PfadUser.EndsWith("\") Then PfadUser &= "\"
-            If Not PfadUser.EndsWith("\") Then PfadUser &= "\"
 
         Else
             PfadUser = My.Computer.FileSystem.SpecialDirectories.MyDocuments
@@ -39,7 +38,6 @@ Partial Public Class frmKochrezepte
             PfadUser &= "VR-Rezept-Verwaltung"
             If Not System.IO.Directory.Exists(PfadUser) Then
                 System.IO.Directory.CreateDirectory(PfadUser)
-            Else
             End If
             If Not PfadUser.EndsWith("\") Then PfadUser &= "\"
         End If
@@ -49,12 +47,8 @@ Partial Public Class frmKochrezepte
 
         PfadUser &= "Daten"
 
-        oV1 = PfadUser
-        If Not oV1.EndsWith("\") Then oV1 &= "\"
-
         If Not System.IO.Directory.Exists(PfadUser) Then
             System.IO.Directory.CreateDirectory(PfadUser)
-        Else
         End If
 
         If Not PfadUser.EndsWith("\") Then PfadUser &= "\"
@@ -67,7 +61,6 @@ Partial Public Class frmKochrezepte
 
         If Not System.IO.Directory.Exists(PfadFotos) Then
             System.IO.Directory.CreateDirectory(PfadFotos)
-        Else
         End If
 
         If Not PfadFotos.EndsWith("\") Then PfadFotos &= "\"
@@ -78,7 +71,6 @@ Partial Public Class frmKochrezepte
 
         If Not System.IO.Directory.Exists(PfadDocs) Then
             System.IO.Directory.CreateDirectory(PfadDocs)
-        Else
         End If
 
         If Not PfadDocs.EndsWith("\") Then PfadDocs &= "\"
@@ -87,7 +79,6 @@ Partial Public Class frmKochrezepte
 
         If Not System.IO.Directory.Exists(PfadHtml) Then
             System.IO.Directory.CreateDirectory(PfadHtml)
-        Else
         End If
 
         If Not PfadHtml.EndsWith("\") Then PfadHtml &= "\"
@@ -96,7 +87,6 @@ Partial Public Class frmKochrezepte
 
         If Not System.IO.Directory.Exists(PfadFotosHtml) Then
             System.IO.Directory.CreateDirectory(PfadFotosHtml)
-        Else
         End If
 
         If Not PfadFotosHtml.EndsWith("\") Then PfadFotosHtml &= "\"
@@ -211,10 +201,10 @@ Partial Public Class frmKochrezepte
         If List1.Rows.Count > 1 Then List1.RowSel = 1
 
         If fBold = 0 Then
-            List1.Font = New System.Drawing.Font(fName, CType(fList, Single), System.Drawing.FontStyle.Regular)
+            List1.Font = New System.Drawing.Font(fName, fList, System.Drawing.FontStyle.Regular)
 
         Else
-            List1.Font = New System.Drawing.Font(fName, CType(fList, Single), System.Drawing.FontStyle.Bold)
+            List1.Font = New System.Drawing.Font(fName, fList, System.Drawing.FontStyle.Bold)
 
         End If
 

@@ -4,14 +4,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmKochrezepte
     Inherits System.Windows.Forms.Form
 
-#Region "IMPORT"
-
-#End Region 'IMPORT
-
-#Region "TOOLBUTTON UP"
-
-#End Region 'TOOLBUTTON UP
-
 #Region "Form Load"
 
     ''' <summary>
@@ -291,7 +283,7 @@ Partial Public Class frmKochrezepte
             txtKohlehydrate.Text = "0"
             txtEiweiss.Text = "0"
             txtPreiskategorie.Text = "0,00"
-            txtPortionen.Text = CStr(1)
+            txtPortionen.Text = "1"
 
             ' Text set here writes nothing by itself: the cleared fields become the recipe's values
             ' (its Kennung and the captions of the free fields stay).
@@ -300,7 +292,7 @@ Partial Public Class frmKochrezepte
                                              txtFettGramm, txtZuckerGramm, txtKohlehydrate, txtEiweiss, txtFrei1, txtFrei2, txtFrei3, txtFrei4, txtFrei5, txtFrei6}
                     List1.SetData(List1.Row, FeldSpalte(feld), feld.Text)
                 Next
-                List1.SetData(List1.Row, CInt(Einkaufszettel), txtEinkaufszettel.Text)
+                List1.SetData(List1.Row, Einkaufszettel, txtEinkaufszettel.Text)
             End If
 
             ' If only the header row is left, a new recipe is created so the fields have a record.

@@ -315,8 +315,6 @@ Partial Public Class frmKochrezepte
             ' The placeholder entry leaves the current filter as it is.
             If auswahl = "Filter Kategorien" Or auswahl = "" Then
                 Exit Sub
-            ElseIf auswahl = "" Then
-                Exit Sub
             End If
             nV = False
             For cRow = 1 To .Rows.Count - 1

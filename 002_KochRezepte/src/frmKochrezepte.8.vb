@@ -39,7 +39,6 @@ Partial Public Class frmKochrezepte
     ''' </summary>
     Private Sub mnuZubereitungToTxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZubereitungToTxt.Click
         ZubereitungToTxt = True
-        Dim StrSQL As String = "Zubereitung" & Me.txtKennung.Text
         Dim fName As String = ""
         fName = PfadDocs & DateiTitel() & "-Zubereitung-" & txtKennung.Text & ".rtf"
         Me.txTextZubereitung.Save(fName, TXTextControl.StreamType.RichTextFormat)
@@ -81,7 +80,6 @@ Partial Public Class frmKochrezepte
         Dim FGEintrag As String = ""
         Dim pos As Integer
         Dim spalte As Integer = 2
-        pos = -1
         Do
             pos = -1
             If flg = True Then
@@ -152,8 +150,7 @@ Partial Public Class frmKochrezepte
 
     Private Sub mnuHilfeHtml_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHilfeHtml.Click
         If IO.File.Exists(My.Application.Info.DirectoryPath & "\Hilfe\Hilfe.htm") Then
-            Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & _
-                                                   "\Hilfe\Hilfe.htm")
+            System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hilfe\Hilfe.htm")
         End If
     End Sub
 
@@ -271,8 +268,7 @@ Partial Public Class frmKochrezepte
         ' nothing happens and no message is shown.
         If executableApp.Length > 0 Then
             If IO.File.Exists(My.Application.Info.DirectoryPath & "\Hilfe\Hilfe.pdf") Then
-                Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & _
-                                                       "\Hilfe\Hilfe.pdf")
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hilfe\Hilfe.pdf")
             End If
         End If
 
@@ -335,7 +331,7 @@ Partial Public Class frmKochrezepte
         If Not My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\Einkaufszettel.exe") Then
             Exit Sub
         End If
-        Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start((My.Application.Info.DirectoryPath & "\Einkaufszettel.exe").Replace("\"c, IO.Path.DirectorySeparatorChar))
+        System.Diagnostics.Process.Start((My.Application.Info.DirectoryPath & "\Einkaufszettel.exe").Replace("\"c, IO.Path.DirectorySeparatorChar))
     End Sub
 
     Private Sub tlbEkz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbEkz.Click

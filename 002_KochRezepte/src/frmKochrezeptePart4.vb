@@ -98,13 +98,13 @@ Partial Public Class frmKochrezepte
     ''' Only the grid entry is cleared. The photo file itself is not deleted here.
     ''' </summary>
     Private Sub btnDelFoto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelFoto.Click
-        List1.SetData(List1.Row, CInt(PfadFoto), "")
+        List1.SetData(List1.Row, PfadFoto, "")
         Me.Image1.Image = Nothing
         Me.Picture1.Image = Nothing
     End Sub
 
     Private Sub mnuFotoLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFotoLoeschen.Click
-        List1.SetData(List1.Row, CInt(PfadFoto), "")
+        List1.SetData(List1.Row, PfadFoto, "")
         Me.Image1.Image = Nothing
         Me.Picture1.Image = Nothing
     End Sub
@@ -139,10 +139,6 @@ Partial Public Class frmKochrezepte
     End Sub
     Sub Savelist1()
         Dim pfad As String
-        Dim zutaten As String
-        Dim zubereitung As String
-        zutaten = "Zutaten" & txtKennung.Text
-        zubereitung = "Zubereitung" & txtKennung.Text
         ' Row 1 holds the captions of the six free columns. An empty caption is filled with "Frei
         ' 1" to "Frei 6" before saving.
         If List1.GetData(1, lbl1) = "" Then List1.SetData(1, lbl1, "Frei 1")
@@ -172,7 +168,6 @@ Partial Public Class frmKochrezepte
 
         Dim filenam As String
         Dim Save As String
-        Save = ""
         filenam = "Rezept " & txtBezeichnung.Text
         Save = txTextZutaten.Text
         ' The ingredients control briefly holds both sections, so one RTF file contains the whole
@@ -182,7 +177,6 @@ Partial Public Class frmKochrezepte
         SaveFileDialog1.Filter = "Rich Text Format (*.rtf)|*.rtf"
         SaveFileDialog1.InitialDirectory = PfadDocs
         SaveFileDialog1.FileName = filenam
-        SaveFileDialog1.Filter = "Rich Text Format (*.rtf)|*.rtf"
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             txTextZutaten.Save(SaveFileDialog1.FileName, TXTextControl.StreamType.RichTextFormat)
         End If
@@ -203,7 +197,7 @@ Partial Public Class frmKochrezepte
     Private Sub txtEinkaufszettel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEinkaufszettel.TextChanged
         If feldEd Then
             feldEd = False
-            List1.SetData(List1.Row, CInt(Einkaufszettel), txtEinkaufszettel.Text)
+            List1.SetData(List1.Row, Einkaufszettel, txtEinkaufszettel.Text)
         End If
     End Sub
 
@@ -217,7 +211,7 @@ Partial Public Class frmKochrezepte
     Private Sub txtEinkaufszettel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtEinkaufszettel.MouseUp
         If e.Button = MouseButtons.Right Then
             If txtEinkaufszettel.Text <> txtEinkaufszettel.Tag Then
-                List1.SetData(List1.Row, CInt(Einkaufszettel), txtEinkaufszettel.Text)
+                List1.SetData(List1.Row, Einkaufszettel, txtEinkaufszettel.Text)
             End If
         End If
     End Sub
@@ -307,7 +301,7 @@ Partial Public Class frmKochrezepte
                     End If
                 Next
                 TextBox1.Text = cleanedText.ToString()
-                List1.SetData(List1.Row, CInt(Zutaten), TextBox1.Text)
+                List1.SetData(List1.Row, Zutaten, TextBox1.Text)
                 TextBox1.Text = ""
                 SaveZutaten()
             End If
@@ -330,7 +324,7 @@ Partial Public Class frmKochrezepte
                 End If
             Next
             TextBox1.Text = cleanedText.ToString()
-            List1.SetData(List1.Row, CInt(Zutaten), TextBox1.Text)
+            List1.SetData(List1.Row, Zutaten, TextBox1.Text)
             TextBox1.Text = ""
         End If
         ToolStrip2.Enabled = False
@@ -389,7 +383,7 @@ Partial Public Class frmKochrezepte
                     str &= txTextZubereitung.Lines(i).Text
                 End If
             Next
-            List1.SetData(List1.Row, CInt(Zubereitung), str)
+            List1.SetData(List1.Row, Zubereitung, str)
         End If
         ToolStrip2.Enabled = False
     End Sub
@@ -402,7 +396,7 @@ Partial Public Class frmKochrezepte
         If e.Button = MouseButtons.Right Then
             If txTextZubereitung.Text <> txTextZubereitung.Tag Then
                 ' Unlike LostFocus, this stores the whole text without dropping letterless lines.
-                List1.SetData(List1.Row, CInt(Zubereitung), txTextZubereitung.Text)
+                List1.SetData(List1.Row, Zubereitung, txTextZubereitung.Text)
                 SaveZubereitung()
             End If
         End If
@@ -416,9 +410,9 @@ Partial Public Class frmKochrezepte
         row = List1.Row
         ' Stops on row 0, or when no row is selected (-1).
         If row <= 0 Then Exit Sub
-        If List1.GetData(row, CInt(PfadFoto)) = "" Then Exit Sub
-        If Not IsNothing(List1.GetData(row, CInt(PfadFoto))) Then
-            pfoto = List1.GetData(row, CInt(PfadFoto))
+        If List1.GetData(row, PfadFoto) = "" Then Exit Sub
+        If Not IsNothing(List1.GetData(row, PfadFoto)) Then
+            pfoto = List1.GetData(row, PfadFoto)
             ' The trailing backslash is added to PfadFotos itself, so it stays for later uses.
             If Not PfadFotos.EndsWith("\") Then PfadFotos &= "\"
             If My.Computer.FileSystem.FileExists(PfadFotos & pfoto) Then
@@ -435,7 +429,7 @@ Partial Public Class frmKochrezepte
     Private Sub cboKategorie_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboKategorie.SelectedIndexChanged
         ' SelectedIndexChanged is also raised when the index is set in code, which writes the
         ' category into the current row as well.
-        List1.SetData(List1.Row, CInt(Kategorie), cboKategorie.Text)
+        List1.SetData(List1.Row, Kategorie, cboKategorie.Text)
     End Sub
 
     Private Sub _mnuItem_contextMenu_Text_Cut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _mnuItem_contextMenu_Text_Cut.Click

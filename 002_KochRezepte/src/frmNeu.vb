@@ -10,14 +10,6 @@ Friend Class frmNeu
     '-------------------------------------------------
     '-------------------------------------------------
 
-    Private Sub frmNeu_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
-
-    End Sub
-
-    Private Sub frmNeu_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-
-    End Sub
-
     Private Sub frmNeu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.lblMeldung.Text = "Geben Sie eine Bezeichnung und eine Kategorie ein." & vbCrLf & "Klicken Sie anschließend auf den Button [Rezept übernehmen]"
         Me.cboKategorie.Text = ""
@@ -442,8 +434,6 @@ Friend Class frmNeu
         If Me.cboBezeichnung.Text = "" Then
             MsgBox("Sie müssen noch einen Kategorie eingeben !")
             cboBezeichnung.Focus()
-        Else
-
         End If
 
 

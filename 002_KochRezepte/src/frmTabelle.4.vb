@@ -172,8 +172,6 @@ Partial Public Class frmTabelle
                     mnuPreiskategorie.Checked = False
                 Case Gobale_Variablen.Eiweiss
                     mnuEiweiss.Checked = False
-                Case Gobale_Variablen.Internet
-                    mnuInternet.Checked = False
                 Case Gobale_Variablen.Zucker
                     mnuZuckerGramm.Checked = False
                 Case Gobale_Variablen.Fett
@@ -209,19 +207,12 @@ Partial Public Class frmTabelle
         End If
     End Sub
 
-    Private Sub grdTabelle_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdTabelle.MouseClick
-
-    End Sub
-
     Private Sub grdTabelle_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdTabelle.MouseDoubleClick
         ' The recipe is found in List1 by its Kennung: the table may be sorted otherwise.
         Dim r As Integer = frmKochrezepte.List1.FindRow(CStr(grdTabelle.GetData(grdTabelle.Row, Kennung)), 1, Kennung, True, True, False)
         frmKochrezepte.List1.Row = r
         frmKochrezepte.List1.RowSel = r
         Me.Close()
-
-    End Sub
-    Private Sub grdTabelle_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdTabelle.MouseMove
 
     End Sub
 

@@ -9,9 +9,6 @@ Public Class frmTabelleKalorien
     Private xPo As Integer
     Private calje100 As Integer
 
-    Private Sub frmTabelleKalorien_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-    End Sub
-
     Private Sub frmTabelleKalorien_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form takes the main form's size and position so it opens directly over it.
         Me.Height = frmKochrezepte.Height
@@ -354,7 +351,6 @@ Public Class frmTabelleKalorien
             grdTabelle.TopRow = iRowZeigen
             grdTabelle.Row = iRowZeigen
             grdTabelle.RowSel = iRowZeigen
-        Else
         End If
     End Sub
 End Class
