@@ -42,7 +42,7 @@ Partial Public Class frmKochrezepte
 
         If TypeOf ActiveControl Is TextBox Then
             ' Swallowing the Enter character stops it from reaching every other TextBox.
-            If e.KeyChar = Convert.ToChar(13) Then e.Handled = True
+            If e.KeyChar = ControlChars.Cr Then e.Handled = True
         End If
     End Sub
 

@@ -99,7 +99,7 @@ Partial Public Class frmKochrezepte
         oVW = oBounds.Width
         oVH = oBounds.Height
 
-        If frmState = 2 Then
+        If frmState = FormWindowState.Maximized Then
             WindowState = FormWindowState.Maximized
 
         Else
@@ -241,9 +241,9 @@ Partial Public Class frmKochrezepte
         ' design size rather than the previous size.
         AlteBreite = 1024
         AlteHoehe = 700
-        ' The Bezeichnung column and column 3 each take half the list width minus 10.
+        ' The Bezeichnung and Kategorie columns each take half the list width minus 10.
         List1.Cols(Bezeichnung).Width = (List1.Width / 2) - 10
-        List1.Cols(3).Width = List1.Cols(Bezeichnung).Width
+        List1.Cols(Kategorie).Width = List1.Cols(Bezeichnung).Width
         cmdFind.Height = txtFind.Height
         ' A list font size above 8 switches the list to Arial, replacing the font name set at
         ' load.

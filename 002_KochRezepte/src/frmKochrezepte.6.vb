@@ -96,9 +96,9 @@ Partial Public Class frmKochrezepte
         Cursor = Cursors.WaitCursor
         Try
             With List1
-                .Cols(1).WidthDisplay = 45
+                .Cols(Foto).WidthDisplay = 45
                 .Rows(1).HeightDisplay = 45
-                .Cols(1).ImageAlign = ImageAlignEnum.Scale
+                .Cols(Foto).ImageAlign = ImageAlignEnum.Scale
 
                 For r = 1 To .Rows.Count - 1
                     pfoto = CStr(List1.GetData(r, PfadFoto))
@@ -136,12 +136,12 @@ Partial Public Class frmKochrezepte
                                 End If
                             End If
 
-                            .SetCellImage(r, 1, LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
+                            .SetCellImage(r, Foto, LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                             .Rows(r).HeightDisplay = CInt(ZeilenHoehe)
 
                             ' The photo column only ever widens, so it ends as wide as the widest
                             ' scaled photo in the list.
-                            If SpaltenBreite > .Cols(1).WidthDisplay Then .Cols(1).WidthDisplay = CInt(SpaltenBreite)
+                            If SpaltenBreite > .Cols(Foto).WidthDisplay Then .Cols(Foto).WidthDisplay = CInt(SpaltenBreite)
                         End If
                     End If
                 Next
@@ -190,7 +190,7 @@ Partial Public Class frmKochrezepte
     End Sub
 
     ''' <summary>
-    ''' Each letter tab's text is compared with the upper-cased first character of column 2. Only
+    ''' Each letter tab's text is compared with the upper-cased first character of Bezeichnung. Only
     ''' the "Alle" tab skips this and shows every row.
     ''' </summary>
     Private Sub TabControl1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl1.MouseClick
@@ -221,7 +221,7 @@ Partial Public Class frmKochrezepte
             Else
                 For r = 1 To .Rows.Count - 1
 
-                    filterTxt = CStr(.GetData(r, 2))
+                    filterTxt = CStr(.GetData(r, Bezeichnung))
                     If filterTxt <> "" Then filterTxt = filterTxt.Substring(0, 1)
                     filterTxt = UCase(filterTxt)
 
@@ -270,7 +270,7 @@ Partial Public Class frmKochrezepte
     Private Sub mnuDelAlleFelder_Click(sender As Object, e As EventArgs) Handles mnuDelAlleFelder.Click
 
         If MessageBox.Show("Wollen Sie wirklich die Inhalte aller Felder von " & vbCrLf & _
-                           List1.GetData(List1.Row, 3) & " " & List1.GetData(List1.Row, 2) & vbCrLf & "löschen?", _
+                           List1.GetData(List1.Row, Kategorie) & " " & List1.GetData(List1.Row, Bezeichnung) & vbCrLf & "löschen?", _
                            "Alle Eingabefelder leeren", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
 
             Call ResetTextBox(Me, True)
@@ -305,13 +305,13 @@ Partial Public Class frmKochrezepte
     Private Sub imgPicTab_Click(sender As Object, e As EventArgs) Handles imgPicTab.Click
         Dim r As Integer = 0
 
-        If Not List1.Cols(1).Visible Then
+        If Not List1.Cols(Foto).Visible Then
             '***Fotos soll angezeigt werden
-            List1.Cols(1).Visible = True
+            List1.Cols(Foto).Visible = True
             ResizePicture()
         Else
             '***Fotos keine Anzeige gewünscht
-            List1.Cols(1).Visible = False
+            List1.Cols(Foto).Visible = False
 
             ' With photos hidden, every row goes back to the header row's height.
             For r = 1 To List1.Rows.Count - 1
@@ -493,8 +493,8 @@ Partial Public Class frmKochrezepte
     Private Sub Loeschen()
 
         If MessageBox.Show("Das aktuelle Rezept " & _
-                            List1.GetData(List1.Row, 2) & " " & _
-                            List1.GetData(List1.Row, 3) & " wird gelöscht !!!", _
+                            List1.GetData(List1.Row, Bezeichnung) & " " & _
+                            List1.GetData(List1.Row, Kategorie) & " wird gelöscht !!!", _
                             "Rezept löschen", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         txTextZutaten.Text = ""

@@ -48,7 +48,7 @@ Partial Public Class frmKochrezepte
 			.Rows.Count += 1
 			newrow = List1.Rows.Count - 1
 
-			.SetData(newrow, 0, newrow)
+			.SetData(newrow, Nr, newrow)
 
 			For nM = 1 To List1.Cols.Count - 1
 				sData = List1.GetData(actRow, nM)
@@ -91,7 +91,7 @@ Partial Public Class frmKochrezepte
 
     Private Sub picPlus_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picPlus.MouseClick
         ' The buttons only act while the photo column is shown. Otherwise they stay as they are.
-        If List1.Cols(1).Visible = True Then
+        If List1.Cols(Foto).Visible = True Then
             Dim i As Integer = 0
             pfoto = ""
             Me.Cursor = Cursors.WaitCursor
@@ -99,9 +99,9 @@ Partial Public Class frmKochrezepte
                 With List1
                     For i = 1 To .Rows.Count - 1
                         If .GetData(i, PfadFoto) <> "" Then
-                            ' Only rows that have a photo path get the larger height, and column 1
-                            ' widens along with them. picMinus uses 40 for both.
-                            .Cols(1).WidthDisplay = 72
+                            ' Only rows that have a photo path get the larger height, and the Foto
+                            ' column widens along with them. picMinus uses 40 for both.
+                            .Cols(Foto).WidthDisplay = 72
                             .Rows(i).HeightDisplay = 72
                         End If
                     Next
@@ -117,7 +117,7 @@ Partial Public Class frmKochrezepte
     End Sub
 
 	Private Sub picMinus_MouseClick(sender As Object, e As MouseEventArgs) Handles picMinus.MouseClick
-        If List1.Cols(1).Visible = True Then
+        If List1.Cols(Foto).Visible = True Then
             Dim i As Integer = 0
             pfoto = ""
             Me.Cursor = Cursors.WaitCursor
@@ -125,7 +125,7 @@ Partial Public Class frmKochrezepte
                 With List1
                     For i = 1 To .Rows.Count - 1
                         If .GetData(i, PfadFoto) <> "" Then
-                            .Cols(1).WidthDisplay = 40
+                            .Cols(Foto).WidthDisplay = 40
                             .Rows(i).HeightDisplay = 40
                         End If
                     Next

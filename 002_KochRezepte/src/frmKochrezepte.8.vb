@@ -79,7 +79,7 @@ Partial Public Class frmKochrezepte
         Dim flg As Boolean
         Dim FGEintrag As String = ""
         Dim pos As Integer
-        Dim spalte As Integer = 2
+        Dim spalte As Integer = Bezeichnung
         Do
             pos = -1
             If flg = True Then

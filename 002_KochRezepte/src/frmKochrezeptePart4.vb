@@ -245,8 +245,7 @@ Partial Public Class frmKochrezepte
             .Margins.Left = 250
         End With
         grdPrint.PrintParameters.PrintPreviewDialog.PrintPreviewControl.AutoZoom = True
-        ' The flags are distinct bits, so adding them equals combining them with Or.
-        grdPrint.PrintGrid("Einkaufszettel", PrintGridFlags.ShowPrintDialog + PrintGridFlags.ShowPageSetupDialog + PrintGridFlags.FitToPageWidth, "", "")
+        grdPrint.PrintGrid("Einkaufszettel", PrintGridFlags.ShowPrintDialog Or PrintGridFlags.ShowPageSetupDialog Or PrintGridFlags.FitToPageWidth, "", "")
 
     End Sub
 

@@ -59,9 +59,9 @@ Friend Class frmNeu
     End Sub
 
     Private Sub cmdAbbruch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAbbruch.Click
-        ' Row 0 is the grid header. Two rows with an empty cell (1, 2) means the only data row is
-        ' still blank, so no recipe exists yet.
-        If frmKochrezepte.List1.Rows.Count = 2 And frmKochrezepte.List1.GetData(1, 2) = "" Then
+        ' Row 0 is the grid header. Two rows with an empty Bezeichnung in row 1 means the only data
+        ' row is still blank, so no recipe exists yet.
+        If frmKochrezepte.List1.Rows.Count = 2 And frmKochrezepte.List1.GetData(1, Bezeichnung) = "" Then
             If MessageBox.Show("Es wurde noch keine Rezept angelegt." & vbCrLf & _
                     "Sie müssen mindestens ein Rezept anlegen!" & vbCrLf & _
                     "Füllen Sie alle Felder aus und drücken Sie anschließend auf" & vbCrLf & _

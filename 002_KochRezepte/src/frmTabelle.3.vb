@@ -120,9 +120,9 @@ Partial Public Class frmTabelle
         cboFilter.Items.Clear()
         cboFilter.Items.Add("Alle anzeigen")
         Try
-            ' This takes the fixed column indices 2 to 10, not named columns. It must run after
-            ' TabListeEinrichten, because the captions are set there.
-            For i As Short = 2 To 10
+            ' This takes the columns Bezeichnung to Kalorien. It must run after TabListeEinrichten,
+            ' because the captions are set there.
+            For i As Short = Bezeichnung To Kalorien
                 strElemente = grdTabelle.Cols(i).Caption
                 cboFilter.Items.Add(strElemente)        ' Einfügen der Spalten in die Combo
             Next i
@@ -203,9 +203,9 @@ Partial Public Class frmTabelle
 
 
     Private Sub imgPicTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgPicTab.Click
-        ' Column 1 visible means photos are currently shown. The handlers are called directly
+        ' The Foto column visible means photos are currently shown. The handlers are called directly
         ' because they do not use sender or e.
-        If Not grdTabelle.Cols(1).Visible = True Then
+        If Not grdTabelle.Cols(Foto).Visible = True Then
             Call tlbMitFotos_Click(Nothing, Nothing)
         Else
             Call tlbOhneFotos_Click(Nothing, Nothing)
@@ -224,9 +224,9 @@ Partial Public Class frmTabelle
         Me.Cursor = Cursors.WaitCursor
         Try
             With grdTabelle
-                .Cols(1).WidthDisplay = 45
+                .Cols(Foto).WidthDisplay = 45
                 .Rows(1).HeightDisplay = 45
-                .Cols(1).ImageAlign = ImageAlignEnum.Scale
+                .Cols(Foto).ImageAlign = ImageAlignEnum.Scale
                 ' Any exception ends the whole loop, so rows after the failing one get no image.
                 For i = 1 To .Rows.Count - 1
                     pfoto = CStr(grdTabelle.GetData(i, PfadFoto))
@@ -263,11 +263,11 @@ Partial Public Class frmTabelle
                             End If
                             ' The grid gets its own image loaded from the file. Picture1 only
                             ' serves to measure the aspect ratio.
-                            grdTabelle.SetCellImage(i, 1, LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
+                            grdTabelle.SetCellImage(i, Foto, LadeBild(pfoto.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                             .Rows(i).HeightDisplay = CInt(newHeight)
                             ' The photo column only grows inside this loop. It ends up as wide as
                             ' the widest scaled photo, and never narrower than the 45 set above.
-                            If newWidth > .Cols(1).WidthDisplay Then .Cols(1).WidthDisplay = CInt(newWidth)
+                            If newWidth > .Cols(Foto).WidthDisplay Then .Cols(Foto).WidthDisplay = CInt(newWidth)
                         End If
                     End If
                 Next i
@@ -281,7 +281,7 @@ Partial Public Class frmTabelle
     End Sub
 
     Private Sub picPlus_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picPlus.MouseClick
-        If grdTabelle.Cols(1).Visible = True Then
+        If grdTabelle.Cols(Foto).Visible = True Then
             Dim i As Integer = 0
             Gobale_Variablen.pfoto = ""
             Me.Cursor = Cursors.WaitCursor
@@ -291,7 +291,7 @@ Partial Public Class frmTabelle
                         ' Only rows that have a photo path get the larger size. The size is the
                         ' same for every photo, whatever its aspect ratio.
                         If .GetData(i, PfadFoto) <> "" Then
-                            .Cols(1).WidthDisplay = 72
+                            .Cols(Foto).WidthDisplay = 72
                             .Rows(i).HeightDisplay = 72
                         End If
                     Next i
@@ -307,7 +307,7 @@ Partial Public Class frmTabelle
     End Sub
 
     Private Sub picMinus_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picMinus.MouseClick
-        If grdTabelle.Cols(1).Visible = True Then
+        If grdTabelle.Cols(Foto).Visible = True Then
             Dim i As Integer = 0
             Gobale_Variablen.pfoto = ""
             Me.Cursor = Cursors.WaitCursor
@@ -316,7 +316,7 @@ Partial Public Class frmTabelle
                     For i = 1 To .Rows.Count - 1
                         ' Only rows with a photo path shrink back to 40.
                         If .GetData(i, PfadFoto) <> "" Then
-                            .Cols(1).WidthDisplay = 40
+                            .Cols(Foto).WidthDisplay = 40
                             .Rows(i).HeightDisplay = 40
                         End If
                     Next i
@@ -333,7 +333,7 @@ Partial Public Class frmTabelle
 
     ' einblenden aller Fotos in der Tabelle
     Private Sub tlbMitFotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbMitFotos.Click, mnuFotosTab.Click
-        grdTabelle.Cols(1).Visible = True
+        grdTabelle.Cols(Foto).Visible = True
         Call ResizePicture()
         tlbMitFotos.Enabled = False
         tlbOhneFotos.Enabled = True
@@ -346,7 +346,7 @@ Partial Public Class frmTabelle
     End Sub
 
     Private Sub tlbOhneFotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbOhneFotos.Click, mnuFotosAusblenden.Click
-        grdTabelle.Cols(1).Visible = False
+        grdTabelle.Cols(Foto).Visible = False
         Dim i As Integer = 0
         For i = 1 To grdTabelle.Rows.Count - 1
             ' Photo rows get the height of header row 0 back.

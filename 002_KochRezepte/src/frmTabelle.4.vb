@@ -220,10 +220,10 @@ Partial Public Class frmTabelle
         Dim i As Integer = 0
         Dim sort As SortFlags = SortFlags.Ascending
         i = cboSortieren.SelectedIndex
-        ' Maps the combo position to a grid column. Item 0 sorts column 2, item 1 column 3, and so
-        ' on. The item order must follow the column order. Any index that matches none of the
-        ' branches below sorts nothing.
-        i = i + 2
+        ' Maps the combo position to a grid column. Item 0 sorts column Bezeichnung, item 1 the
+        ' next column, and so on. The item order must follow the column order. Any index that
+        ' matches none of the branches below sorts nothing.
+        i = i + Bezeichnung
         If i = Gobale_Variablen.Bezeichnung Then
             grdTabelle.Cols(i).Sort = SortFlags.Ascending
             ' Sorts on the range of columns from Bezeichnung through Kategorie as keys.
@@ -269,7 +269,7 @@ Partial Public Class frmTabelle
                     Exit Sub
                 End If
                 ' Filter combo item n filters grid column n + 1. For example, item 2 filters
-                ' column 3. This offset differs from the sort combo, which uses + 2.
+                ' column 3. This offset differs from the sort combo, which adds Bezeichnung (2).
                 s = cboFilter.SelectedIndex + 1
                 rowText = ""
                 gef = False

@@ -62,7 +62,7 @@ Public Class frmTabelleKalorien
 
         ZutatenHolen()
 
-        lblMeldung.Text = "In Spalte [Eingabe Gramm] geben Sie ein, wieviel Gramm Sie von den Zutaten benötigen." & Chr(13) & Chr(10) & "Bestätigen Sie Ihre Eingaben mit [ENTER]"
+        lblMeldung.Text = "In Spalte [Eingabe Gramm] geben Sie ein, wieviel Gramm Sie von den Zutaten benötigen." & vbCrLf & "Bestätigen Sie Ihre Eingaben mit [ENTER]"
     End Sub
 
     Friend Sub LadeVariablen()
