@@ -4,7 +4,7 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmKochrezepte
     Inherits System.Windows.Forms.Form
 
-#Region "Form Load"
+#Region "Liste, Fotos und Menüs"
 
     ''' <summary>
     ''' A checked item means the start window is shown, so NoSplash holds the opposite. The option
@@ -536,6 +536,6 @@ Partial Public Class frmKochrezepte
 
     End Sub
 
-#End Region 'Form Load
+#End Region
 
 End Class
