@@ -213,15 +213,15 @@ Partial Public Class frmKochrezepte
     ''' Ordner, wie im Einkaufszettel.
     ''' </summary>
     Public Sub AlleDatenSichern()
-        Dim WC As String = Now.DayOfWeek.ToString
-        Select Case WC
-            Case "Saturday" : WC = "Samstag"
-            Case "Sunday" : WC = "Sonntag"
-            Case "Monday" : WC = "Montag"
-            Case "Tuesday" : WC = "Dienstag"
-            Case "Wednesday" : WC = "Mittwoch"
-            Case "Thursday" : WC = "Donnerstag"
-            Case "Friday" : WC = "Freitag"
+        Dim Wochentag As String = Now.DayOfWeek.ToString
+        Select Case Wochentag
+            Case "Saturday" : Wochentag = "Samstag"
+            Case "Sunday" : Wochentag = "Sonntag"
+            Case "Monday" : Wochentag = "Montag"
+            Case "Tuesday" : Wochentag = "Dienstag"
+            Case "Wednesday" : Wochentag = "Mittwoch"
+            Case "Thursday" : Wochentag = "Donnerstag"
+            Case "Friday" : Wochentag = "Freitag"
         End Select
         Dim folder As New FolderBrowserDialog
         With folder
@@ -237,7 +237,7 @@ Partial Public Class frmKochrezepte
         ' as the same folder whatever its separators.
         Dim gleich As Boolean = Path.GetFullPath(pSicherung.Replace("\", "/")).TrimEnd("/"c, "\"c) = Path.GetFullPath(PfadDaten.Replace("\", "/")).TrimEnd("/"c, "\"c)
         If Not pSicherung.EndsWith("\") Then pSicherung &= "\"
-        pSicherung = pSicherung & WC & "\"
+        pSicherung = pSicherung & Wochentag & "\"
         If gleich Then
             MessageBox.Show("Quellpfad und Zielpfad sind identisch!" & vbNewLine & _
                         "Der Ordner kann nicht auf sich selbst kopiert werden.", "Rezept-Verwaltung sichern.", _
